@@ -1,0 +1,28 @@
+Public Class frLog
+    Private Shared DesignTimeCaption As String = ""
+    Private Sub frLog_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        SqlConnection1.ConnectionString = frMain.CurrentConnectionString
+        SqlConnection1.Open()
+        If DesignTimeCaption = "" Then DesignTimeCaption = Me.Text
+        Me.Text = DesignTimeCaption & " (" + SqlConnection1.DataSource.ToString + "-" + SqlConnection1.Database.ToString + ")"
+        Dim SDR As SqlClient.SqlDataReader = SqlCommand1.ExecuteReader
+        While SDR.Read
+            ToolStripComboBox1.Items.Add(SDR.GetInt32(0))
+        End While
+        SDR.Close()
+        SqlConnection1.Close()
+        ToolStripComboBox1.SelectedText = CurRow
+        PJ_StateLogTA1.FillByError(PJ_DS1.PJ_StateLog, CurRow)
+    End Sub
+
+    Private Sub ToolStripButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton1.Click
+        PJ_DS1.PJ_StateLog.Clear()
+        ' The typed text is converted to the task number; text that is not a number throws.
+        PJ_StateLogTA1.FillByError(PJ_DS1.PJ_StateLog, ToolStripComboBox1.Text)
+    End Sub
+
+    Private Sub frLog_Resize(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Resize
+        ' Width is pinned to 628 on every resize, so the user can change only the height.
+        Me.Width = 628
+    End Sub
+End Class
