@@ -44,7 +44,8 @@ Public Class Form6
                         Application.DoEvents()
                         PrgTTrd.Start()
                         ' The database must exist first, because every script block opens a
-                        ' connection to the chosen catalog.
+                        ' connection to the chosen catalog, which is the new database.
+                        ComboBox1.SelectedIndex = ComboBox1.Items.Add(TextBox1.Text)
                         CreateBase()
                         ParseSQLBatch()
                         PrgTTrd.Abort()
@@ -122,6 +123,8 @@ Public Class Form6
             Form1.Visible = True
             Form1.AbortMaster = True
         Finally
+            ' A failed command leaves the connection open; the next block must be able to reuse it.
+            SqlConnection1.Close()
             Cursor = SavePointer
         End Try
     End Sub
@@ -137,13 +140,15 @@ Public Class Form6
         ' The 2005 and 2000 templates use different placeholders, so each branch replaces its own.
         If Form1.SqlVersion2005 Then
             SQLCommand = My.Resources.CreateDatabase2005
-            ' The template's fixed folder and logical file names are rewritten. For example, the
-            ' name "Proj" gives Proj_Data and Proj_Log in the folder chosen with Button2.
+            SQLCommand = SQLCommand.Replace("[PJ]", "[" & TextBox1.Text & "]")
+            ' The template's database name, fixed folder and logical file names are rewritten. For
+            ' example, the name "Proj" gives Proj_Data and Proj_Log in the folder chosen with Button2.
             SQLCommand = SQLCommand.Replace("D:\SQL", FolderBrowserDialog1.SelectedPath)
             SQLCommand = SQLCommand.Replace("PJ_Data", TextBox1.Text & "_Data")
             SQLCommand = SQLCommand.Replace("PJ_Log", TextBox1.Text & "_Log")
         Else
             SQLCommand = My.Resources.CreateDatabase2000
+            SQLCommand = SQLCommand.Replace("[PE]", "[" & TextBox1.Text & "]")
             SQLCommand = SQLCommand.Replace("E:\BASE", FolderBrowserDialog1.SelectedPath)
             SQLCommand = SQLCommand.Replace("PE_Data", TextBox1.Text & "_Data")
             SQLCommand = SQLCommand.Replace("PE_Log", TextBox1.Text & "_Log")
@@ -167,6 +172,8 @@ Public Class Form6
             Form1.Visible = True
             Form1.AbortMaster = True
         Finally
+            ' A failed command leaves the connection open; the next block must be able to reuse it.
+            SqlConnection1.Close()
             Cursor = SavePointer
         End Try
     End Sub
@@ -264,7 +271,7 @@ Public Class Form6
     ''' Progress window.
     ''' </summary>
     Private Sub ProgressShow()
-        Dim T As New Progress
+        Dim T As New frProgress
         T.ShowDialog()
     End Sub
 
