@@ -118,6 +118,13 @@ Public Class Hello
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         Me.Close()
     End Sub
+    ''' <summary>
+    ''' The borderless form is dragged by its body: the grab point is kept for Form1_MouseMove.
+    ''' </summary>
+    Private Sub Form1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+        FormMoving = True
+        StartPoint = New Point(e.X, e.Y)
+    End Sub
     Private Sub Form1_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Me.MouseUp
         FormMoving = False
     End Sub
