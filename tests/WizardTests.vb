@@ -120,6 +120,32 @@ Public Class WizardTests
     End Function
 
     <Fact>
+    Public Sub Form7WritesTheConnectionStringIntoBothConfigFiles()
+        Dim folder = IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid.ToString("N"))
+        IO.Directory.CreateDirectory(folder)
+        For Each name In {"Reminder.exe.config", "ProjectExplorer.exe.config"}
+            IO.File.Copy(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, name), IO.Path.Combine(folder, name))
+        Next
+        Dim saved = Environment.CurrentDirectory
+        Form1.SqlConnectionString = "Data Source=127.0.0.1;Initial Catalog=Chosen;User ID=sa;Password=StandIn1"
+        Try
+            Environment.CurrentDirectory = folder
+            Dim step7 As New Form7
+            step7.Show()
+            step7.Button1.PerformClick()
+        Finally
+            Environment.CurrentDirectory = saved
+        End Try
+        Dim reminder As New Xml.XmlDocument, explorer As New Xml.XmlDocument
+        reminder.Load(IO.Path.Combine(folder, "Reminder.exe.config"))
+        explorer.Load(IO.Path.Combine(folder, "ProjectExplorer.exe.config"))
+        Assert.Equal(Form1.SqlConnectionString, reminder.SelectSingleNode("/configuration/applicationSettings/Reminder.My.MySettings/setting[@name='SQLConnectionString']/value").InnerText)
+        Assert.Equal(Form1.SqlConnectionString, explorer.SelectSingleNode("/configuration/connectionStrings/add[@name='ProjectExplorer.My.MySettings.SQLConnectionString0']/@connectionString").Value)
+        Assert.StartsWith("Строки коннекта к SQL:", Boxes.Texts.Single)
+        Assert.NotNull(MessageBoxes.OpenForm(Of Form8))
+    End Sub
+
+    <Fact>
     Public Sub Form8TellsTheOutcomeAndEndsTheWizard()
         Form1.AbortMaster = True
         Dim last As New Form8

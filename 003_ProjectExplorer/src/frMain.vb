@@ -270,7 +270,11 @@ Public Class frMain
     End Sub
     Private Sub BindingNavigatorAddNewItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BindingNavigatorAddNewItem.Click
         If DebugTraceMode Then DebugTrace.Add("BS1_AddNewItem.")
-        If Not Icon31.IsIconSetting(True) Then BS1.AddNew()
+        If Not Icon31.IsIconSetting(True) Then
+            ' BS1_AddingNew adds the row to PJ_Error itself; Mono's BindingSource then refuses to
+            ' add that row to its view a second time, which leaves nothing undone.
+            Try : BS1.AddNew() : Catch ex As InvalidOperationException : End Try
+        End If
     End Sub
 
 

@@ -4,14 +4,19 @@
 Public Class frProgress
 
     ''' <summary>
-    ''' Its callers end the dialog by aborting its thread. Under Mono that leaves the window on
-    ''' the screen, so the form is disposed as the abort unwinds.
+    ''' Its callers end the dialog by aborting its thread. Under Mono a modal dialog disables the
+    ''' forms of every thread and the abort skips both their enabling and the window's end, so
+    ''' both are done here as the abort unwinds.
     ''' </summary>
     Public Shadows Function ShowDialog() As DialogResult
+        Dim EnabledForms As List(Of Form) = Application.OpenForms.Cast(Of Form).Where(Function(F) F.Enabled).ToList
         Try
             Return MyBase.ShowDialog()
         Finally
             Dispose()
+            For Each F As Form In EnabledForms
+                F.Enabled = True
+            Next
         End Try
     End Function
 
