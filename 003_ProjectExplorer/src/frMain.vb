@@ -66,6 +66,9 @@ Public Class frMain
         Dim progressThread As New Threading.Thread(AddressOf Progress)
         progressThread.Start()
 
+        ' Mono's grid, left on its new row while Fill resets the list, asks BS1 for a new task and
+        ' shows one row only; without the new row during the load it shows the rows loaded.
+        gr1.AllowUserToAddRows = False
         With PJ_DS1
             Try
                 PJ_ErrorTA1.Fill(.PJ_Error)
@@ -112,6 +115,7 @@ Public Class frMain
         End With
 
         FormLoad = False
+        gr1.AllowUserToAddRows = True
         progressThread.Abort()
         Me.Cursor = OldCursor
         If DebugTraceMode Then DebugTrace.Add("Form1_Load. End." & My.Computer.Registry.LocalMachine.GetValue("TrialCount"))
@@ -435,6 +439,8 @@ Public Class frMain
             Dim view As DataView = PJ_DS1.DefaultViewManager.CreateDataView(PJ_DS1.PJ_Error)
             view.RowFilter = filter
             BS1.DataSource = view
+            ' Mono's BindingSource clears the new view's RowFilter with its own empty Filter.
+            BS1.Filter = filter
         End If
     End Sub
 

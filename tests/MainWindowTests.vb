@@ -1,0 +1,321 @@
+Imports System.Windows.Forms
+Imports Microsoft.Win32
+Imports ProjectExplorer
+Imports Xunit
+
+''' <summary>frMain as the program joins it: its default instance, against a database on the stand-in.</summary>
+Public Class MainWindowTests
+    Implements IDisposable
+    Private ReadOnly Boxes As New MessageBoxes
+    Private ReadOnly Db As New TestDatabase
+    Private Main As frMain
+
+    Public Sub New()
+        Dim types As New DS_Definition.PJ_DSTableAdapters.PJ_ErrorTypeTableAdapter
+        Dim progs As New DS_Definition.PJ_DSTableAdapters.PJ_ProgTableAdapter
+        Dim projects As New DS_Definition.PJ_DSTableAdapters.PJ_ProjectTableAdapter
+        types.Connection.ConnectionString = Db.ConnectionString
+        progs.Connection.ConnectionString = Db.ConnectionString
+        projects.Connection.ConnectionString = Db.ConnectionString
+        For Each name In {"First", "Second"}
+            types.Insert(name, Icon)
+            progs.Insert(name, Icon)
+            projects.Insert(name, Icon)
+        Next
+    End Sub
+
+    ''' <summary>A 16x16 icon, as frNew stores it.</summary>
+    Public Shared ReadOnly Property Icon As Byte()
+        Get
+            Dim stream As New IO.MemoryStream
+            Using bitmap As New Drawing.Bitmap(16, 16)
+                Drawing.Icon.FromHandle(bitmap.GetHicon).Save(stream)
+            End Using
+            Return stream.ToArray
+        End Get
+    End Property
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Global.ProjectExplorer.My.MyProject.Forms.frMain = Nothing
+        For Each f In Application.OpenForms.Cast(Of Form).ToList
+            f.Dispose()
+        Next
+        Boxes.Dispose()
+    End Sub
+
+    ''' <summary>Starts the main window on Db, after a first start if this machine has had none.</summary>
+    Private Function Open() As frMain
+        If Registry.LocalMachine.GetValue("TrialCount") Is Nothing Then
+            FirstStart()
+            Boxes.Texts.Clear()
+        End If
+        frMain.StopRequest = False
+        frMain.CurrentConnectionString = Db.ConnectionString
+        Main = Global.ProjectExplorer.My.MyProject.Forms.frMain
+        Main.Show()
+        Application.DoEvents()
+        Return Main
+    End Function
+
+    Private Sub AddTask(text As String, project As Integer, programmer As Integer, type As Integer)
+        TestDatabase.Execute(Db.ConnectionString, "INSERT INTO PJ_Error (TesterDirectComment, ToErrorType, ToProject, ToProgrammer, CreateSignature, CreateDate) VALUES (N'" & text & "', " & type & ", " & project & ", " & programmer & ", N'me', '2024-01-01')")
+    End Sub
+
+    Private Function Scalar(sql As String) As Object
+        Return TestDatabase.Execute(Db.ConnectionString, sql)
+    End Function
+
+    ''' <summary>The journal rows as "ToError:OldProg,OldProj,OldType>NewProg,NewProj,NewType", in order.</summary>
+    Private Function Journal() As List(Of String)
+        Dim rows As New List(Of String)
+        Using c As New SqlClient.SqlConnection(Db.ConnectionString)
+            c.Open()
+            Dim r = New SqlClient.SqlCommand("SELECT ToError, OldProg, OldProj, OldType, NewProg, NewProj, NewType FROM PJ_StateLog ORDER BY i", c).ExecuteReader
+            While r.Read
+                rows.Add(r(0) & ":" & r(1).ToString & "," & r(2).ToString & "," & r(3).ToString & ">" & r(4).ToString & "," & r(5).ToString & "," & r(6).ToString)
+            End While
+        End Using
+        Return rows
+    End Function
+
+    Private Sub Choose(project As Integer, programmer As Integer, type As Integer)
+        Main.Icon31.CurProjKey = project
+        Main.Icon31.CurProgKey = programmer
+        Main.Icon31.CurTypeKey = type
+    End Sub
+
+    ''' <summary>Raises a grid mouse event the way a click on cell (column, row) does.</summary>
+    Private Sub GridEvent(name As String, column As Integer, row As Integer)
+        GetType(DataGridView).GetMethod(name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance, Nothing, {GetType(DataGridViewCellEventArgs)}, Nothing).Invoke(Main.gr1, {New DataGridViewCellEventArgs(column, row)})
+    End Sub
+
+    ''' <summary>The processes whose command line names InstallSQLStructure.exe.</summary>
+    Private Shared Function Wizards() As List(Of Integer)
+        Dim found As New List(Of Integer)
+        For Each folder In IO.Directory.GetDirectories("/proc")
+            Dim pid As Integer
+            If Not Integer.TryParse(IO.Path.GetFileName(folder), pid) Then Continue For
+            Try
+                If IO.File.ReadAllText(IO.Path.Combine(folder, "cmdline")).Contains("InstallSQLStructure.exe") Then found.Add(pid)
+            Catch ex As IO.IOException
+            Catch ex As UnauthorizedAccessException
+            End Try
+        Next
+        Return found
+    End Function
+
+    ''' <summary>The program's first start on a machine: no TrialCount yet.</summary>
+    Private Sub FirstStart()
+        Dim first = Global.ProjectExplorer.My.MyProject.Forms.frMain
+        first.Show()
+        Global.ProjectExplorer.My.MyProject.Forms.frMain = Nothing
+        For Each pid In Wizards()
+            Process.GetProcessById(pid).Kill()
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub TheFirstStartRunsTheWizardAndQuits()
+        Registry.LocalMachine.DeleteValue("TrialCount", False)
+        Dim before = Wizards().Count
+        Dim first = Global.ProjectExplorer.My.MyProject.Forms.frMain
+        first.Show()
+        Dim started = Wizards().Count - before
+        For Each pid In Wizards()
+            Process.GetProcessById(pid).Kill()
+        Next
+        Assert.Equal(1, started)
+        Assert.Equal(0, Registry.LocalMachine.GetValue("TrialCount"))
+        Assert.StartsWith("Это первый запуск программы.", Boxes.Texts(0))
+        Assert.True(first.IsDisposed Or Not first.Visible)
+    End Sub
+
+    <Fact>
+    Public Sub OpensWithServerAndDatabaseInItsCaptionAndTheTasksWithTheirIcons()
+        AddTask("one", 1, 2, 1)
+        AddTask("two", 2, 2, 2)
+        Scalar("INSERT INTO PJ_Comment (ToError, PrgDirectComment) VALUES (2, N'noted')")
+        Open()
+        Assert.EndsWith("(127.0.0.1-" & Db.Name & ")", Main.Text)
+        Assert.Equal(3, Main.gr1.Rows.Count)
+        Assert.Equal("one", Main.gr1.Rows(0).Cells(4).Value)
+        Assert.Equal(Icon, Main.gr1.Rows(0).Cells(3).Value)
+        Assert.Equal(Main.CommentNo.ToArray, Main.gr1.Rows(0).Cells(5).Value)
+        Assert.Equal(Main.CommentYes.ToArray, Main.gr1.Rows(1).Cells(5).Value)
+        Assert.Equal(0, Main.PJ_DS1.PJ_Error(0).IsCommentsPresent)
+        Assert.Equal(1, Main.PJ_DS1.PJ_Error(1).IsCommentsPresent)
+    End Sub
+
+    <Fact>
+    Public Sub ThePlusButtonAddsATaskWithTheChosenIconsAndJournalsIt()
+        AddTask("one", 1, 1, 1)
+        Open()
+        Choose(2, 1, 2)
+        Main.BindingNavigatorAddNewItem.PerformClick()
+        Assert.Equal(2, Scalar("SELECT count(*) FROM PJ_Error"))
+        Assert.Equal(2, Scalar("SELECT ToProject FROM PJ_Error WHERE i = 2"))
+        Assert.Equal(2, Scalar("SELECT ToErrorType FROM PJ_Error WHERE i = 2"))
+        Assert.Equal({"2:,,>1,2,2"}, Journal())
+        Assert.Equal(2, Main.PJ_DS1.PJ_Error.Count)
+    End Sub
+
+    <Fact>
+    Public Sub AddingIsRefusedWhileASelectorIsUnchosen()
+        AddTask("one", 1, 1, 1)
+        Open()
+        Choose(1, 1, 0)
+        Main.BindingNavigatorAddNewItem.PerformClick()
+        Assert.Equal(1, Scalar("SELECT count(*) FROM PJ_Error"))
+        Assert.Equal({"Выберите иконки проекта, программиста и типа задачи."}, Boxes.Texts)
+    End Sub
+
+    <Fact>
+    Public Sub ADatabaseWithoutIconsShowsTheWarning()
+        Dim empty As New TestDatabase
+        frMain.StopRequest = False
+        frMain.CurrentConnectionString = empty.ConnectionString
+        Main = Global.ProjectExplorer.My.MyProject.Forms.frMain
+        Main.Show()
+        ' The grid's new row asks BS1 for a task. Mono's BindingSource, given none, then adds a
+        ' blank row of its own, which the main window cannot read.
+        Record.Exception(Sub() Main.BS1.AddNew())
+        Dim warning As frWarning = Nothing
+        For i = 1 To 100
+            Application.DoEvents()
+            warning = MessageBoxes.OpenForm(Of frWarning)
+            If warning IsNot Nothing Then Exit For
+            Threading.Thread.Sleep(50)
+        Next
+        Assert.NotNull(warning)
+        warning.Invoke(Sub() warning.Close())
+        Assert.Equal(0, TestDatabase.Execute(empty.ConnectionString, "SELECT count(*) FROM PJ_Error"))
+    End Sub
+
+    <Fact>
+    Public Sub AnEditedTextIsWrittenWhenTheCellIsLeft()
+        AddTask("one", 1, 1, 1)
+        Open()
+        Main.gr1.CurrentCell = Main.gr1.Rows(0).Cells(4)
+        Main.gr1.BeginEdit(False)
+        Main.gr1.EditingControl.Text = "one, edited"
+        Main.gr1.EndEdit()
+        Assert.Equal("one, edited", Scalar("SELECT TesterDirectComment FROM PJ_Error WHERE i = 1"))
+    End Sub
+
+    <Fact>
+    Public Sub SetChangesProjectProgrammerAndTypeAfterConfirmationAndJournalsOldAndNew()
+        AddTask("one", 1, 1, 1)
+        AddTask("two", 1, 1, 1)
+        Open()
+        Choose(2, 2, 2)
+        Main.btSet.PerformClick()
+        Assert.Equal({"Вы действительно хотите сменить проект?", "Вы действительно хотите сменить программиста?"}, Boxes.Texts)
+        Assert.Equal(2, Scalar("SELECT ToProgrammer FROM PJ_Error WHERE i = 1"))
+        Assert.Equal(2, Scalar("SELECT ToErrorType FROM PJ_Error WHERE i = 1"))
+        Assert.Equal({"1:1,1,1>2,2,2"}, Journal())
+        Assert.Equal(1, Main.BS1.Position)
+
+        Boxes.Answer = DialogResult.No
+        Choose(2, 1, 2)
+        Main.btSet.PerformClick()
+        Assert.Equal(1, Scalar("SELECT ToProject FROM PJ_Error WHERE i = 2"))
+        Assert.Equal(1, Main.Icon31.CurProjKey)
+        Assert.Single(Journal())
+    End Sub
+
+    <Fact>
+    Public Sub DeleteJournalsAndRemovesATaskButKeepsOneWithComments()
+        For Each task In {"one", "two", "three", "four"}
+            AddTask(task, 1, 1, 1)
+        Next
+        Scalar("INSERT INTO PJ_Comment (ToError, PrgDirectComment) VALUES (1, N'noted')")
+        Open()
+        Main.BindingNavigatorDeleteItem.PerformClick()
+        Main.BS1.Position = 1
+        Scalar("INSERT INTO PJ_Comment (ToError, PrgDirectComment) VALUES (2, N'late')")
+        Main.BindingNavigatorDeleteItem.PerformClick()
+        Main.BS1.Position = Main.BS1.Find("i", 3)
+        Main.BindingNavigatorDeleteItem.PerformClick()
+        Assert.Equal(3, Scalar("SELECT count(*) FROM PJ_Error"))
+        Assert.Null(Scalar("SELECT i FROM PJ_Error WHERE i = 3"))
+        Assert.Equal(2, Boxes.Texts.Count)
+        Assert.All(Boxes.Texts, Sub(t) Assert.Equal("По этой записи сохранена переписка. Удалить окончательно ее нельзя.", t))
+        Assert.Equal({"2:,,>,,", "3:,,>,,"}, Journal())
+        Assert.Equal(DataRowState.Deleted, Main.PJ_DS1.PJ_Error(2).RowState)
+    End Sub
+
+    <Fact>
+    Public Sub FilterShowsTheChosenTasksAndAllWhenNoneIsChosen()
+        AddTask("one", 1, 1, 1)
+        AddTask("two", 2, 1, 2)
+        AddTask("three", 2, 2, 2)
+        Open()
+        Choose(2, 0, 2)
+        Main.btFilter.PerformClick()
+        Assert.Equal(2, Main.BS1.Count)
+        Choose(2, 2, 0)
+        Main.btFilter.PerformClick()
+        Assert.Equal(1, Main.BS1.Count)
+        Choose(0, 0, 0)
+        Main.btFilter.PerformClick()
+        Assert.Equal(3, Main.BS1.Count)
+    End Sub
+
+    <Fact>
+    Public Sub AcceptChangesCommitsTheRowsAndClearsTheFoundKeys()
+        AddTask("one", 1, 1, 1)
+        Open()
+        Main.PJ_DS1.PJ_Error(0).TesterDirectComment = "changed"
+        Main.FindNameKey.Rows.Add(1)
+        Main.BindingNavigatorAcceptChanges.PerformClick()
+        Assert.Equal(DataRowState.Unchanged, Main.PJ_DS1.PJ_Error(0).RowState)
+        Assert.Equal(0, Main.FindNameKey.Count)
+    End Sub
+
+    <Fact>
+    Public Sub OneClickModeKeepsTheChosenTypeFromRowToRow()
+        AddTask("one", 1, 1, 1)
+        AddTask("two", 2, 2, 2)
+        Open()
+        Main.BS1.MoveNext()
+        Assert.Equal(2, Main.Icon31.CurTypeKey)
+        frMain.OneClickMode = True
+        Try
+            Main.Icon31.CurTypeKey = 2
+            Main.BS1.MovePrevious()
+            Assert.Equal(1, Main.Icon31.CurProjKey)
+            Assert.Equal(2, Main.Icon31.CurTypeKey)
+        Finally
+            frMain.OneClickMode = False
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub SerialClickModeCyclesTheTypeAndWritesOnceWhenTheMouseLeaves()
+        AddTask("one", 1, 1, 1)
+        Open()
+        Main.SerialClickMode = True
+        GridEvent("OnCellClick", 3, 0)
+        Assert.Equal(2, Main.PJ_DS1.PJ_Error(0).ToErrorType)
+        GridEvent("OnCellClick", 3, 0)
+        Assert.Equal(1, Main.PJ_DS1.PJ_Error(0).ToErrorType)
+        GridEvent("OnCellClick", 3, 0)
+        Assert.Equal(1, Scalar("SELECT ToErrorType FROM PJ_Error WHERE i = 1"))
+        GridEvent("OnCellMouseLeave", 3, 0)
+        Assert.Equal(2, Scalar("SELECT ToErrorType FROM PJ_Error WHERE i = 1"))
+        Assert.Equal({"1:1,1,1>1,1,2"}, Journal())
+    End Sub
+
+    <Fact>
+    Public Sub ToTrayHidesTheWindowAndTheMenuItemClosesIt()
+        AddTask("one", 1, 1, 1)
+        Open()
+        Main.chTray.Checked = True
+        Main.Close()
+        Assert.False(Main.Visible)
+        Assert.False(Main.IsDisposed)
+        Main.chTray.Checked = False
+        Main.ЗавершениеРаботыToolStripMenuItem.PerformClick()
+        Assert.True(Main.IsDisposed)
+    End Sub
+End Class
