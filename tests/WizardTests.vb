@@ -6,7 +6,7 @@ Imports Xunit
 ''' <summary>The setup wizard's steps Form6, Form7 and Form8 against the stand-in, joined as the wizard joins them.</summary>
 Public Class WizardTests
     Implements IDisposable
-    Private ReadOnly Boxes As New MessageBoxes
+    Private ReadOnly Boxes As New Dialogs
 
     Public Sub New()
         Form1.SqlServerName = "127.0.0.1"
@@ -52,7 +52,7 @@ Public Class WizardTests
         Assert.Equal(name, New SqlConnectionStringBuilder(Form1.SqlConnectionString).InitialCatalog)
         Assert.Equal(1, TablesIn(Form1.SqlConnectionString))
         Assert.Contains("Новая база успешно создана.", Boxes.Texts)
-        Assert.NotNull(MessageBoxes.OpenForm(Of Form7))
+        Assert.NotNull(Dialogs.OpenForm(Of Form7))
     End Sub
 
     <Fact>
@@ -81,7 +81,7 @@ Public Class WizardTests
         Assert.False(Form1.AbortMaster)
         Assert.Contains("Initial Catalog=" & db.Name, Form1.SqlConnectionString)
         Assert.DoesNotContain("Необходимая для работы структура SQL-данных успешно создана.", Boxes.Texts)
-        Assert.NotNull(MessageBoxes.OpenForm(Of Form7))
+        Assert.NotNull(Dialogs.OpenForm(Of Form7))
     End Sub
 
     <Fact>
@@ -103,9 +103,9 @@ Public Class WizardTests
         Form1.SqlPass = password
         Step6(Sub(f) f.TextBox1.Text = "Never")
         Assert.True(Form1.AbortMaster)
-        Assert.True(MessageBoxes.OpenForm(Of Form1).Visible)
+        Assert.True(Dialogs.OpenForm(Of Form1).Visible)
         Assert.StartsWith("Не удалось установить коннект с SQL-сервером.", Boxes.Texts.Single)
-        Assert.Null(MessageBoxes.OpenForm(Of Form7))
+        Assert.Null(Dialogs.OpenForm(Of Form7))
         Assert.False(Databases().Contains("Never"))
     End Sub
 
@@ -142,7 +142,7 @@ Public Class WizardTests
         Assert.Equal(Form1.SqlConnectionString, reminder.SelectSingleNode("/configuration/applicationSettings/Reminder.My.MySettings/setting[@name='SQLConnectionString']/value").InnerText)
         Assert.Equal(Form1.SqlConnectionString, explorer.SelectSingleNode("/configuration/connectionStrings/add[@name='ProjectExplorer.My.MySettings.SQLConnectionString0']/@connectionString").Value)
         Assert.StartsWith("Строки коннекта к SQL:", Boxes.Texts.Single)
-        Assert.NotNull(MessageBoxes.OpenForm(Of Form8))
+        Assert.NotNull(Dialogs.OpenForm(Of Form8))
     End Sub
 
     <Fact>

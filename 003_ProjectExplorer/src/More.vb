@@ -61,6 +61,7 @@ Public Class More
         SqlConnection1.Close()
 
         ' Получаем добавленный пользователем "подробный" комментарий к такой-же ошибке
+        PJ_CommentTA1.Connection.ConnectionString = frMain.CurrentConnectionString
         PJ_CommentTA1.Fill(PJ_DS1.PJ_Comment, CurRow)
         Dim I As Integer
         For I = 0 To PJ_DS1.PJ_Comment.Rows.Count - 1
@@ -75,9 +76,11 @@ Public Class More
         Dim StrPos As Integer = txMore.TextLength
         Dim StrLEn As Integer = Str1.Length
         txMore.AppendText(Str1)
+        ' The appended text is selected before its font is read: Mono's RichTextBox has no font
+        ' for the empty selection at the end of its text.
+        txMore.Select(StrPos, StrLEn)
         Dim SavedFont As Font = txMore.SelectionFont
         Dim ChangedFont As New System.Drawing.Font(SavedFont, FntStyle)
-        txMore.Select(StrPos, StrLEn)
         txMore.SelectionFont = ChangedFont
     End Sub
 
@@ -138,7 +141,8 @@ Public Class More
             Else ' Это строка с вложением. Пытаемся получить из предшествующего заголовка данные о файле
                 For I As Integer = ClickLineNumber To 0 Step -1
                     Dim FirstCharIndex As Integer = txMore.GetFirstCharIndexFromLine(I) ' Номер первого символа выделяемой строки
-                    txMore.Select(FirstCharIndex, txMore.Lines(I).Length - 1)
+                    ' Mono refuses the negative length that an empty line gives here.
+                    txMore.Select(FirstCharIndex, Math.Max(txMore.Lines(I).Length - 1, 0))
                     If txMore.SelectionFont.Bold Then ' Это строка с данными о типе и времени внесения вложения - пробуем распарсить её
                         Dim Data As String
                         Try
@@ -254,13 +258,13 @@ Public Class More
                     ' в FolderBrowserDialog1.SelectedPath - имя последней открывавшейся папки, а в txAttach.Text - имя последнего
                     ' упакованного файла. Совпадение этих имён означает, что после последней упаковки данное вложение не изменялось.
                     Dim S1 As New System.IO.FileStream(ZipFile, System.IO.FileMode.Open, System.IO.FileAccess.Read, System.IO.FileShare.Read, 1000)
-                    Dim AttachData(FileLen(ZipFile)) As Byte
+                    Dim AttachData(FileLen(ZipFile) - 1) As Byte
                     S1.Read(AttachData, 0, FileLen(ZipFile))
                     S1.Close()
                     PJ_CommentTA1.Insert(CurRow, txURL.Text, txComment.Text, Environment.UserDomainName & "\" & Environment.UserName, Now, AttachData, txAttach.Text)
                 Else ' В текушем файловом пути к вложению нет признака ZIP - просто добавляем вложение.
                     Dim S1 As New System.IO.FileStream(OpenFileDialog1.FileName, System.IO.FileMode.Open, System.IO.FileAccess.Read, System.IO.FileShare.Read, 1000)
-                    Dim AttachData(FileLen(OpenFileDialog1.FileName)) As Byte
+                    Dim AttachData(FileLen(OpenFileDialog1.FileName) - 1) As Byte
                     S1.Read(AttachData, 0, FileLen(OpenFileDialog1.FileName))
                     S1.Close()
                     PJ_CommentTA1.Insert(CurRow, txURL.Text, txComment.Text, Environment.UserDomainName & "\" & Environment.UserName, Now, AttachData, txAttach.Text)

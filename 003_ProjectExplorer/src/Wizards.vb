@@ -4,11 +4,18 @@
 ''' </summary>
 Public Module Wizards
 
-    ''' <summary>Packs Folder into Folder.ZIP beside it and returns the archive's path.</summary>
+    ''' <summary>
+    ''' Packs Folder into Folder.ZIP beside it and returns the archive's path at once. As with the
+    ''' system's own wizard, the archive is written after the call returns: the caller watches for it.
+    ''' </summary>
     Public Function ZipWizard(ByVal Folder As String) As String
         Dim Archive As String = Folder.TrimEnd(IO.Path.DirectorySeparatorChar) & ".ZIP"
-        If IO.File.Exists(Archive) Then IO.File.Delete(Archive)
-        IO.Compression.ZipFile.CreateFromDirectory(Folder, Archive)
+        Dim Packer As New Threading.Thread(Sub()
+                                               Threading.Thread.Sleep(500)
+                                               If IO.File.Exists(Archive) Then IO.File.Delete(Archive)
+                                               IO.Compression.ZipFile.CreateFromDirectory(Folder, Archive)
+                                           End Sub)
+        Packer.Start()
         Return Archive
     End Function
 

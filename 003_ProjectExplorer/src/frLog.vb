@@ -12,6 +12,7 @@ Public Class frLog
         SDR.Close()
         SqlConnection1.Close()
         ToolStripComboBox1.SelectedText = CurRow
+        PJ_StateLogTA1.Connection.ConnectionString = frMain.CurrentConnectionString
         PJ_StateLogTA1.FillByError(PJ_DS1.PJ_StateLog, CurRow)
     End Sub
 

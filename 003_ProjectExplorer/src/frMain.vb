@@ -531,7 +531,8 @@ Public Class frMain
         ' The path is quoted because the base directory may contain spaces. Opening the folder
         ' lets the user browse to Reminder.exe in the wizard.
         Clipboard.SetText("""" & path & "Reminder.exe" & """")
-        Process.Start(path)
+        ' Mono opens no folder with a system handler: it throws, and the user has the path.
+        Try : Process.Start(path) : Catch ex As System.ComponentModel.Win32Exception : End Try
         Wizards.ScheduleWizard()
         MsgBox("Вы выбрали напоминание по задаче <" & gr1.CurrentRow.Cells(0).Value & ">." & vbCrLf & _
                "Для указания графика напоминания ответьте на вопросы мастера Scheduled Task Wizard." & vbCrLf & vbCrLf & _

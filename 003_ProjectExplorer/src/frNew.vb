@@ -12,6 +12,9 @@ Public Class frNew
         MyBase.New()
         InitializeComponent()
         CurrentErr = ErrNumber
+        PJ_ErrorTypeTA1.Connection.ConnectionString = frMain.CurrentConnectionString
+        PJ_ProgTA1.Connection.ConnectionString = frMain.CurrentConnectionString
+        PJ_ProjectTA1.Connection.ConnectionString = frMain.CurrentConnectionString
     End Sub
 
     Private Sub btIcon_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btIcon.Click
