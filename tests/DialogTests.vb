@@ -98,4 +98,114 @@ Public Class DialogTests
         Assert.Equal({"Сохранить введенное в базу?"}, Boxes.Texts)
         Assert.Equal(1, Scalar("SELECT count(*) FROM PJ_Comment WHERE PrgDirectComment = N'typed, not sent'"))
     End Sub
+    <Fact>
+    Public Sub NewIconIsStoredAndShownAtOnce()
+        AddTask("one", 1, 1, 1)
+        Open()
+        Dim ico = IO.Path.Combine(TempFolder(), "new.ico")
+        IO.File.WriteAllBytes(ico, Icon)
+        Boxes.Actions(GetType(frNew)) = Sub(f)
+                                            Dim form = CType(f, frNew)
+                                            form.rbProg.Checked = True
+                                            form.txName.Text = "Carol"
+                                            Boxes.Files.Enqueue(ico)
+                                            form.btIcon.PerformClick()
+                                            form.btOK.PerformClick()
+                                        End Sub
+        Main.ДобавитьНовуюИконкуToolStripMenuItem.PerformClick()
+        Assert.Equal("Carol", Scalar("SELECT ProgrammerName FROM PJ_Prog WHERE i = 3"))
+        Assert.Equal("Carol", Main.Icon31.CurProgName)
+        Assert.Equal(3, Main.Icon31.CurProgKey)
+    End Sub
+
+    <Fact>
+    Public Sub FindGivesTheTasksByTextAndByComment()
+        AddTask("Printer jams", 1, 1, 1)
+        AddTask("Screen flickers", 1, 1, 1)
+        Scalar("INSERT INTO PJ_Comment (ToError, PrgDirectComment) VALUES (2, N'the printer driver')")
+        Open()
+        Boxes.Actions(GetType(frFind)) = Sub(f)
+                                             Dim form = CType(f, frFind)
+                                             form.TextBox1.Text = "printer"
+                                             form.Button1.PerformClick()
+                                         End Sub
+        Main.НайтиToolStripMenuItem.PerformClick()
+        Assert.Equal({1}, (From r As DS_Definition.PJ_DS.FindRow In Main.FindNameKey Select r.i).ToArray)
+        Assert.Equal({2}, (From r As DS_Definition.PJ_DS.FindRow In Main.FindComKey Select r.i).ToArray)
+    End Sub
+
+    <Fact>
+    Public Sub JournalShowsTheCurrentTaskAndAnotherOneChosen()
+        AddTask("one", 1, 1, 1)
+        AddTask("two", 1, 1, 1)
+        Scalar("INSERT INTO PJ_StateLog (ToError, StateDate, NewProg, NewProj, NewType) VALUES (1, '2024-01-01', 1, 1, 1)")
+        Scalar("INSERT INTO PJ_StateLog (ToError, StateDate, OldType, NewType) VALUES (2, '2024-01-02', 1, 2)")
+        Scalar("INSERT INTO PJ_StateLog (ToError, StateDate, OldType, NewType) VALUES (2, '2024-01-03', 2, 1)")
+        Open()
+        Dim counts As New List(Of Integer)
+        Boxes.Actions(GetType(frLog)) = Sub(f)
+                                            Dim form = CType(f, frLog)
+                                            counts.Add(form.PJ_DS1.PJ_StateLog.Count)
+                                            form.ToolStripComboBox1.Text = "2"
+                                            form.ToolStripButton1.PerformClick()
+                                            counts.Add(form.PJ_DS1.PJ_StateLog.Count)
+                                            form.Close()
+                                        End Sub
+        Main.ЖурналToolStripMenuItem.PerformClick()
+        Assert.Equal({1, 2}, counts)
+    End Sub
+
+    <Fact>
+    Public Sub ModesChangeAtOnce()
+        AddTask("one", 1, 1, 1)
+        Open()
+        Boxes.Actions(GetType(frMode)) = Sub(f)
+                                             Dim form = CType(f, frMode)
+                                             form.CheckBox1.Checked = True
+                                             form.CheckBox2.Checked = True
+                                             form.CheckBox3.Checked = True
+                                             form.Close()
+                                         End Sub
+        Try
+            Main.НастройкаToolStripMenuItem.PerformClick()
+            Assert.True(frMain.OneClickMode)
+            Assert.True(Main.SerialClickMode)
+            Assert.True(Main.DebugTraceMode)
+        Finally
+            frMain.OneClickMode = False
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub SessionLogAndInDebugTraceModeTheTrace()
+        AddTask("one", 1, 1, 1)
+        AddTask("two", 1, 1, 1)
+        Open()
+        Main.SaveToolStripMenuItem.PerformClick()
+        Assert.Equal(2, Dialogs.OpenForm(Of frDebugSaveChanges).g1.Rows.Cast(Of DataGridViewRow).Count(Function(r) Not r.IsNewRow))
+        Dialogs.OpenForm(Of frDebugSaveChanges).Close()
+        Main.DebugTraceMode = True
+        Main.BS1.MoveNext()
+        Main.BindingNavigatorAcceptChanges.PerformClick()
+        Assert.NotNull(Dialogs.OpenForm(Of frDebugSaveChanges))
+        Assert.Contains(Dialogs.OpenForm(Of frDebugStackTrace).DataGridView1.Rows.Cast(Of DataGridViewRow), Function(r) CStr(r.Cells(0).Value) = "AcceptChanges.")
+    End Sub
+
+    <Fact>
+    Public Sub RemindPutsTheReminderOnTheClipboardAndRunsTheSchedulingWizard()
+        AddTask("one", 1, 1, 1)
+        Open()
+        Main.НапомнитьToolStripMenuItem.PerformClick()
+        Assert.Equal("""" & AppDomain.CurrentDomain.BaseDirectory & "Reminder.exe""", Clipboard.GetText)
+        Assert.StartsWith("Вы выбрали напоминание по задаче <1>.", Boxes.Texts.Single)
+    End Sub
+
+    <Fact>
+    Public Sub TheGreetingOpensAndItsSoundGoesToTheStandIn()
+        frMain.HelloWordHandler(Nothing, EventArgs.Empty)
+        Dim hello = Dialogs.OpenForm(Of Hello)
+        Assert.True(hello.Visible)
+        hello.Button1.PerformClick()
+        Assert.True(hello.IsDisposed)
+    End Sub
 End Class

@@ -4,13 +4,16 @@ Imports System.Windows.Forms
 ''' <summary>
 ''' Answers each message box and common dialog that the code under test shows on this thread:
 ''' message boxes with Answer (their texts are kept), file dialogs with the next of Files, the
-''' other dialogs with their OK button. Its timer ticks inside the dialog's own modal loop.
+''' other dialogs with their OK button, and the program's own dialogs by the test's action for
+''' their type (run from the message loop, so that the dialogs they open are answered too). Its
+''' timer ticks inside the dialog's own modal loop.
 ''' </summary>
 Public Class Dialogs
     Implements IDisposable
     Public ReadOnly Texts As New List(Of String)
     Public Answer As DialogResult = DialogResult.Yes
     Public ReadOnly Files As New Queue(Of String)
+    Public ReadOnly Actions As New Dictionary(Of Type, Action(Of Form))
     Private WithEvents Timer As New Timer With {.Interval = 50}
     Private Const Hidden As BindingFlags = BindingFlags.NonPublic Or BindingFlags.Instance
 
@@ -21,7 +24,11 @@ Public Class Dialogs
     Private Sub Timer_Tick(sender As Object, e As EventArgs) Handles Timer.Tick
         For Each f As Form In Application.OpenForms.Cast(Of Form).ToList
             If Not f.Visible Then Continue For
-            If f.GetType.Name = "MessageBoxForm" Then
+            Dim act As Action(Of Form) = Nothing
+            If Actions.TryGetValue(f.GetType, act) Then
+                Actions.Remove(f.GetType)
+                f.BeginInvoke(act, f)
+            ElseIf f.GetType.Name = "MessageBoxForm" Then
                 Texts.Add(CStr(f.GetType.GetField("msgbox_text", Hidden).GetValue(f)))
                 f.DialogResult = Answer
             ElseIf f.GetType.Name = "DialogForm" Then
@@ -45,6 +52,13 @@ Public Class Dialogs
         End While
         Return Nothing
     End Function
+
+    ''' <summary>Disposes the forms that a test left open.</summary>
+    Public Shared Sub CloseAll()
+        For Each f In Application.OpenForms.Cast(Of Form).ToList
+            f.Dispose()
+        Next
+    End Sub
 
     Public Shared Function OpenForm(Of T As Form)() As T
         Return Application.OpenForms.OfType(Of T).FirstOrDefault

@@ -37,9 +37,7 @@ Public MustInherit Class MainWindowBase
 
     Public Sub Dispose() Implements IDisposable.Dispose
         Global.ProjectExplorer.My.MyProject.Forms.frMain = Nothing
-        For Each f In Application.OpenForms.Cast(Of Form).ToList
-            f.Dispose()
-        Next
+        Dialogs.CloseAll()
         Boxes.Dispose()
     End Sub
 

@@ -20,9 +20,7 @@ Public Class WizardTests
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        For Each f In Application.OpenForms.Cast(Of Form).ToList
-            f.Dispose()
-        Next
+        Dialogs.CloseAll()
         Boxes.Dispose()
     End Sub
 

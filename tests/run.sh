@@ -12,9 +12,19 @@ for i in $(seq 100); do (exec 3<>/dev/tcp/127.0.0.1/1433) 2>/dev/null && break; 
 cd bin
 export MONO_IOMAP=all
 runner=${NUGET_PACKAGES:-$HOME/.nuget/packages}/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe
-timeout 1800 mono "$runner" ProjectExplorer.Tests.dll -parallel none -noshadow 2>&1 | tee test-output.txt
-summary=$(grep -o 'Total: [0-9]*, Errors: [0-9]*, Failed: [0-9]*, Skipped: [0-9]*' test-output.txt | tail -1)
-[ -n "$summary" ] || { echo "0 passed, 1 failed"; exit 1; }
-read -r total errors failed skipped <<< "$(echo "$summary" | tr -dc '0-9 ' | tr -s ' ')"
+# One runner a test class. Mono's Windows Forms, with the program's dialogs on a second thread,
+# now and then hangs a run: a class whose run gives no summary within its time is run again.
+: > test-output.txt
+for class in DataLayerTests ReminderTests WizardTests MainWindowTests DialogTests; do
+  for attempt in 1 2 3; do
+    timeout -k 10 120 mono "$runner" ProjectExplorer.Tests.dll -parallel none -noshadow -class "Tests.$class" > "run-$class.txt" 2>&1
+    grep -q 'Total: [0-9]*, Errors' "run-$class.txt" && break
+    echo "$class: no summary (attempt $attempt), run again"
+  done
+  grep -v -E 'X11 Error|^  (Error|Request|Resource ID|Serial|Hwnd|Control):' "run-$class.txt" | tee -a test-output.txt
+done
+set -- $(grep -o 'Total: [0-9]*, Errors: [0-9]*, Failed: [0-9]*, Skipped: [0-9]*' test-output.txt | tr -dc '0-9 \n' | awk '{t+=$1; e+=$2; f+=$3; s+=$4} END {print NR, t, e, f, s}')
+runs=$1 total=$2 errors=$3 failed=$4 skipped=$5
+[ "$runs" = 5 ] || { echo "$((total - errors - failed - skipped)) passed, $((errors + failed + 1)) failed"; exit 1; }
 echo "$((total - errors - failed - skipped)) passed, $((errors + failed)) failed"
 [ $((errors + failed)) -eq 0 ]
