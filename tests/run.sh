@@ -16,8 +16,8 @@ runner=${NUGET_PACKAGES:-$HOME/.nuget/packages}/xunit.runner.console/2.9.3/tools
 # now and then hangs a run: a class whose run gives no summary within its time is run again.
 : > test-output.txt
 for class in DataLayerTests ReminderTests WizardTests MainWindowTests DialogTests; do
-  for attempt in 1 2 3; do
-    timeout -k 10 120 mono "$runner" ProjectExplorer.Tests.dll -parallel none -noshadow -class "Tests.$class" > "run-$class.txt" 2>&1
+  for attempt in 1 2 3 4 5 6; do
+    timeout -k 10 75 mono "$runner" ProjectExplorer.Tests.dll -parallel none -noshadow -class "Tests.$class" > "run-$class.txt" 2>&1
     grep -q 'Total: [0-9]*, Errors' "run-$class.txt" && break
     echo "$class: no summary (attempt $attempt), run again"
   done
