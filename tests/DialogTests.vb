@@ -192,6 +192,71 @@ Public Class DialogTests
     End Sub
 
     <Fact>
+    Public Sub ReconnectListsTheConnectionsAndReloadsFromTheChosenOne()
+        AddTask("here", 1, 1, 1)
+        Dim other As New TestDatabase
+        AddIcons(other.ConnectionString)
+        TestDatabase.Execute(other.ConnectionString, "INSERT INTO PJ_Error (TesterDirectComment, ToErrorType, ToProject, ToProgrammer) VALUES (N'elsewhere', 1, 1, 1)")
+        Dim settings = Global.ProjectExplorer.My.MySettings.Default
+        Dim saved = {settings("SQLConnectionString0"), settings("SQLConnectionString1")}
+        settings("SQLConnectionString0") = Db.ConnectionString
+        settings("SQLConnectionString1") = other.ConnectionString
+        Open()
+        Dim marked As New List(Of Drawing.Color)
+        Boxes.Actions(GetType(frReconnect)) = Sub(f)
+                                                  Dim form = CType(f, frReconnect)
+                                                  marked.AddRange(From r As DataGridViewRow In form.G1.Rows Select r.Cells(0).Style.BackColor)
+                                                  form.G1.CurrentCell = form.G1.Rows(1).Cells(0)
+                                                  form.Button1.PerformClick()
+                                              End Sub
+        Try
+            Main.ReconnectToolStripMenuItem.PerformClick()
+        Finally
+            settings("SQLConnectionString0") = saved(0)
+            settings("SQLConnectionString1") = saved(1)
+        End Try
+        Assert.Equal({Drawing.Color.Aqua, Drawing.Color.Empty}, marked.Take(2))
+        Assert.Equal(other.ConnectionString, frMain.CurrentConnectionString)
+        Assert.EndsWith("-" & other.Name & ")", Main.Text)
+        Assert.Equal("elsewhere", Main.PJ_DS1.PJ_Error(0).TesterDirectComment)
+        Assert.Equal(1, Main.PJ_DS1.PJ_Error.Count)
+    End Sub
+
+    <Fact>
+    Public Sub PrintPutsTheRowsPageByPageOnThePrinter()
+        For i = 1 To 12
+            AddTask("t" & i, 1, 1, 1)
+        Next
+        Open()
+        Dim folder = IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "PDF")
+        IO.Directory.CreateDirectory(folder)
+        Dim before = IO.Directory.GetFiles(folder, "*.pdf")
+        Main.FontDialog1.Font = New Drawing.Font(Main.Font.FontFamily, 72)
+        Main.ПечатьToolStripMenuItem.PerformClick()
+        Dim pages As New List(Of String)
+        For i = 1 To 200
+            Dim printed = IO.Directory.GetFiles(folder, "*.pdf").Except(before).FirstOrDefault
+            If printed IsNot Nothing Then
+                pages = Pdftotext(printed).Split(ChrW(12)).ToList
+                If pages.Count > 1 Then Exit For
+            End If
+            Threading.Thread.Sleep(100)
+        Next
+        ' 72 pt rows: nine a page. Mono draws the text in points instead of hundredths of an inch,
+        ' so the lowest rows of a full page fall off the paper there; the top ones stay.
+        Assert.Contains("1.t1", pages(0))
+        Assert.DoesNotContain("10.t10", pages(0))
+        Assert.Contains("10.t10", pages(1))
+        Assert.Contains("12.t12", pages(1))
+    End Sub
+
+    Private Shared Function Pdftotext(file As String) As String
+        Using tool = Process.Start(New ProcessStartInfo("pdftotext", "-layout """ & file & """ -") With {.UseShellExecute = False, .RedirectStandardOutput = True})
+            Return tool.StandardOutput.ReadToEnd
+        End Using
+    End Function
+
+    <Fact>
     Public Sub RemindPutsTheReminderOnTheClipboardAndRunsTheSchedulingWizard()
         AddTask("one", 1, 1, 1)
         Open()

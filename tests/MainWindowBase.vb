@@ -11,12 +11,17 @@ Public MustInherit Class MainWindowBase
     Protected Main As frMain
 
     Public Sub New()
+        AddIcons(Db.ConnectionString)
+    End Sub
+
+    ''' <summary>Two error types, programmers and projects, each with an icon.</summary>
+    Protected Shared Sub AddIcons(connection As String)
         Dim types As New DS_Definition.PJ_DSTableAdapters.PJ_ErrorTypeTableAdapter
         Dim progs As New DS_Definition.PJ_DSTableAdapters.PJ_ProgTableAdapter
         Dim projects As New DS_Definition.PJ_DSTableAdapters.PJ_ProjectTableAdapter
-        types.Connection.ConnectionString = Db.ConnectionString
-        progs.Connection.ConnectionString = Db.ConnectionString
-        projects.Connection.ConnectionString = Db.ConnectionString
+        types.Connection.ConnectionString = connection
+        progs.Connection.ConnectionString = connection
+        projects.Connection.ConnectionString = connection
         For Each name In {"First", "Second"}
             types.Insert(name, Icon)
             progs.Insert(name, Icon)

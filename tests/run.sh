@@ -1,6 +1,7 @@
 #!/usr/bin/env bash
-# Builds everything, starts the SQL Server stand-in on a fresh data folder, runs the tests under
-# Mono, stops the stand-in, and ends with the line "N passed, N failed".
+# Builds everything, starts the SQL Server stand-in on a fresh data folder and the printer
+# stand-in, runs the tests under Mono, stops the SQL stand-in, and ends with the line
+# "N passed, N failed".
 set -u
 cd "$(dirname "$0")/.."
 dotnet build ProjectExplorer.sln -nologo -v q || exit 1
@@ -9,6 +10,10 @@ dotnet stubs/SqlServerStandIn/bin/SqlServerStandIn.dll --data "$data" > "$data.l
 server=$!
 trap 'kill $server 2>/dev/null; rm -rf "$data" "$data.log"' EXIT
 for i in $(seq 100); do (exec 3<>/dev/tcp/127.0.0.1/1433) 2>/dev/null && break; sleep 0.2; done
+# The printer stand-in: CUPS with a cups-pdf printer as the default, which prints into ~/PDF.
+lpstat -r | grep -q 'is running' || cupsd
+for i in $(seq 50); do lpstat -r | grep -q 'is running' && break; sleep 0.2; done
+lpstat -d 2>/dev/null | grep -q ': PDF$' || { lpadmin -p PDF -v cups-pdf:/ -P /usr/share/ppd/cups-pdf/CUPS-PDF_opt.ppd -E && lpadmin -d PDF; }
 cd bin
 export MONO_IOMAP=all
 runner=${NUGET_PACKAGES:-$HOME/.nuget/packages}/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe
