@@ -12,8 +12,9 @@ Public Class DialogTests
         Return folder
     End Function
 
+    ''' <summary>Runs the message loop until the condition holds, for 20 seconds at most.</summary>
     Private Shared Sub WaitFor(condition As Func(Of Boolean))
-        For i = 1 To 200
+        For i = 1 To 800
             If condition() Then Exit Sub
             Application.DoEvents()
             Threading.Thread.Sleep(25)
@@ -233,15 +234,12 @@ Public Class DialogTests
         Dim before = IO.Directory.GetFiles(folder, "*.pdf")
         Main.FontDialog1.Font = New Drawing.Font(Main.Font.FontFamily, 72)
         Main.ПечатьToolStripMenuItem.PerformClick()
-        Dim pages As New List(Of String)
-        For i = 1 To 200
-            Dim printed = IO.Directory.GetFiles(folder, "*.pdf").Except(before).FirstOrDefault
-            If printed IsNot Nothing Then
-                pages = Pdftotext(printed).Split(ChrW(12)).ToList
-                If pages.Count > 1 Then Exit For
-            End If
-            Threading.Thread.Sleep(100)
-        Next
+        Dim pages As String() = {}
+        WaitFor(Function()
+                    Dim printed = IO.Directory.GetFiles(folder, "*.pdf").Except(before).FirstOrDefault
+                    If printed IsNot Nothing Then pages = Pdftotext(printed).Split(ChrW(12))
+                    Return pages.Length > 1
+                End Function)
         ' 72 pt rows: nine a page. Mono draws the text in points instead of hundredths of an inch,
         ' so the lowest rows of a full page fall off the paper there; the top ones stay.
         Assert.Contains("1.t1", pages(0))
