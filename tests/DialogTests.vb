@@ -77,13 +77,44 @@ Public Class DialogTests
         comments.Insert(1, "", "the file", "DOMAIN\ann", New Date(2024, 2, 3, 4, 5, 6, 700), bytes, name)
         Dim form As New More(1)
         form.Show()
-        Dim line = Array.IndexOf(form.txMore.Lines, name)
-        Dim first = form.txMore.GetFirstCharIndexFromLine(line)
-        form.txMore.Select(first, name.Length)
-        Dim point = form.txMore.GetPositionFromCharIndex(first + 1)
-        GetType(Control).GetMethod("OnDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(form.txMore, {New MouseEventArgs(MouseButtons.Left, 2, point.X, point.Y + 2, 0)})
+        DoubleClickLine(form, name)
         Assert.Equal(bytes, IO.File.ReadAllBytes(IO.Path.Combine(IO.Path.GetTempPath(), name)))
         Assert.Equal({"Нет стандартного приложения для чтения файлов такого типа."}, Boxes.Texts)
+    End Sub
+
+    <Fact>
+    Public Sub DoubleClickOnAZipAttachmentBringsItBackAndOpensItInTheBrowser()
+        AddTask("Printer jams", 1, 1, 1)
+        Open()
+        Dim name = "logs" & Guid.NewGuid.ToString("N").Substring(0, 6) & ".ZIP"
+        Dim stream As New IO.MemoryStream
+        Using archive As New IO.Compression.ZipArchive(stream, IO.Compression.ZipArchiveMode.Create)
+            Using writer As New IO.StreamWriter(archive.CreateEntry("a.txt").Open)
+                writer.Write("first log")
+            End Using
+        End Using
+        Dim comments As New DS_Definition.PJ_DSTableAdapters.PJ_CommentTableAdapter
+        comments.Connection.ConnectionString = Db.ConnectionString
+        comments.Insert(1, "", "the logs", "DOMAIN\ann", New Date(2024, 2, 3, 4, 5, 6), stream.ToArray, name)
+        Dim form As New More(1)
+        form.Show()
+        DoubleClickLine(form, name)
+        Dim browsers = Processes(name)
+        For Each pid In browsers
+            Process.GetProcessById(pid).Kill()
+        Next
+        Assert.Equal(stream.ToArray, IO.File.ReadAllBytes(IO.Path.Combine(IO.Path.GetTempPath(), name)))
+        Assert.Single(browsers)
+        Assert.Empty(Boxes.Texts)
+        Assert.True(form.Visible)
+    End Sub
+
+    ''' <summary>Double-clicks the line of More's text that reads text, as the user does.</summary>
+    Private Shared Sub DoubleClickLine(form As More, text As String)
+        Dim first = form.txMore.GetFirstCharIndexFromLine(Array.IndexOf(form.txMore.Lines, text))
+        form.txMore.Select(first, text.Length)
+        Dim point = form.txMore.GetPositionFromCharIndex(first + 1)
+        GetType(Control).GetMethod("OnDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(form.txMore, {New MouseEventArgs(MouseButtons.Left, 2, point.X, point.Y + 2, 0)})
     End Sub
 
     <Fact>
@@ -146,10 +177,10 @@ Public Class DialogTests
         Dim counts As New List(Of Integer)
         Boxes.Actions(GetType(frLog)) = Sub(f)
                                             Dim form = CType(f, frLog)
-                                            counts.Add(form.PJ_DS1.PJ_StateLog.Count)
+                                            counts.Add(form.DataGridView1.Rows.Cast(Of DataGridViewRow).Count(Function(r) Not r.IsNewRow))
                                             form.ToolStripComboBox1.Text = "2"
                                             form.ToolStripButton1.PerformClick()
-                                            counts.Add(form.PJ_DS1.PJ_StateLog.Count)
+                                            counts.Add(form.DataGridView1.Rows.Cast(Of DataGridViewRow).Count(Function(r) Not r.IsNewRow))
                                             form.Close()
                                         End Sub
         Main.ЖурналToolStripMenuItem.PerformClick()
@@ -204,9 +235,11 @@ Public Class DialogTests
         settings("SQLConnectionString1") = other.ConnectionString
         Open()
         Dim marked As New List(Of Drawing.Color)
+        Dim tallEnough As Boolean
         Boxes.Actions(GetType(frReconnect)) = Sub(f)
                                                   Dim form = CType(f, frReconnect)
                                                   marked.AddRange(From r As DataGridViewRow In form.G1.Rows Select r.Cells(0).Style.BackColor)
+                                                  tallEnough = form.G1.Rows.Cast(Of DataGridViewRow).All(Function(r) r.Height >= r.GetPreferredHeight(r.Index, DataGridViewAutoSizeRowMode.AllCells, True))
                                                   form.G1.CurrentCell = form.G1.Rows(1).Cells(0)
                                                   form.Button1.PerformClick()
                                               End Sub
@@ -217,6 +250,7 @@ Public Class DialogTests
             settings("SQLConnectionString1") = saved(1)
         End Try
         Assert.Equal({Drawing.Color.Aqua, Drawing.Color.Empty}, marked.Take(2))
+        Assert.True(tallEnough)
         Assert.Equal(other.ConnectionString, frMain.CurrentConnectionString)
         Assert.EndsWith("-" & other.Name & ")", Main.Text)
         Assert.Equal("elsewhere", Main.PJ_DS1.PJ_Error(0).TesterDirectComment)

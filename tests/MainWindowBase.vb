@@ -92,14 +92,14 @@ Public MustInherit Class MainWindowBase
         GetType(DataGridView).GetMethod(name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance, Nothing, {GetType(DataGridViewCellEventArgs)}, Nothing).Invoke(Main.gr1, {New DataGridViewCellEventArgs(column, row)})
     End Sub
 
-    ''' <summary>The processes whose command line names InstallSQLStructure.exe.</summary>
-    Protected Shared Function Wizards() As List(Of Integer)
+    ''' <summary>The processes whose command line names program.</summary>
+    Protected Shared Function Processes(program As String) As List(Of Integer)
         Dim found As New List(Of Integer)
         For Each folder In IO.Directory.GetDirectories("/proc")
             Dim pid As Integer
             If Not Integer.TryParse(IO.Path.GetFileName(folder), pid) Then Continue For
             Try
-                If IO.File.ReadAllText(IO.Path.Combine(folder, "cmdline")).Contains("InstallSQLStructure.exe") Then found.Add(pid)
+                If IO.File.ReadAllText(IO.Path.Combine(folder, "cmdline")).Contains(program) Then found.Add(pid)
             Catch ex As IO.IOException
             Catch ex As UnauthorizedAccessException
             End Try
@@ -112,7 +112,7 @@ Public MustInherit Class MainWindowBase
         Dim first = Global.ProjectExplorer.My.MyProject.Forms.frMain
         first.Show()
         Global.ProjectExplorer.My.MyProject.Forms.frMain = Nothing
-        For Each pid In Wizards()
+        For Each pid In Processes("InstallSQLStructure.exe")
             Process.GetProcessById(pid).Kill()
         Next
     End Sub

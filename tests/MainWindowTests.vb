@@ -10,11 +10,11 @@ Public Class MainWindowTests
     <Fact>
     Public Sub TheFirstStartRunsTheWizardAndQuits()
         Registry.LocalMachine.DeleteValue("TrialCount", False)
-        Dim before = Wizards().Count
+        Dim before = Processes("InstallSQLStructure.exe").Count
         Dim first = Global.ProjectExplorer.My.MyProject.Forms.frMain
         first.Show()
-        Dim started = Wizards().Count - before
-        For Each pid In Wizards()
+        Dim started = Processes("InstallSQLStructure.exe").Count - before
+        For Each pid In Processes("InstallSQLStructure.exe")
             Process.GetProcessById(pid).Kill()
         Next
         Assert.Equal(1, started)
@@ -30,6 +30,7 @@ Public Class MainWindowTests
         Scalar("INSERT INTO PJ_Comment (ToError, PrgDirectComment) VALUES (2, N'noted')")
         Open()
         Assert.EndsWith("(127.0.0.1-" & Db.Name & ")", Main.Text)
+        Assert.True(Main.gr1.Bottom <= Main.BN1.Top)
         Assert.Equal(3, Main.gr1.Rows.Count)
         Assert.Equal("one", Main.gr1.Rows(0).Cells(4).Value)
         Assert.Equal(Icon, Main.gr1.Rows(0).Cells(3).Value)
@@ -63,15 +64,30 @@ Public Class MainWindowTests
     End Sub
 
     <Fact>
-    Public Sub ADatabaseWithoutIconsShowsTheWarning()
+    Public Sub TheGridsNewRowAddsATaskWithTheChosenIconsAndTakesItsText()
+        AddTask("one", 1, 1, 1)
+        Open()
+        Choose(2, 1, 2)
+        Main.gr1.CurrentCell = Main.gr1.Rows(Main.gr1.NewRowIndex).Cells(4)
+        Application.DoEvents()
+        Assert.Equal(2, Main.gr1.CurrentRow.Cells(0).Value)
+        Main.gr1.BeginEdit(False)
+        Main.gr1.EditingControl.Text = "two"
+        Main.gr1.EndEdit()
+        Assert.Equal(2, Scalar("SELECT count(*) FROM PJ_Error"))
+        Assert.Equal("two", Scalar("SELECT TesterDirectComment FROM PJ_Error WHERE i = 2"))
+        Assert.Equal(2, Scalar("SELECT ToProject FROM PJ_Error WHERE i = 2"))
+        Assert.Equal({"2:,,>1,2,2"}, Journal())
+    End Sub
+
+    <Fact>
+    Public Sub TheGridsNewRowInADatabaseWithoutIconsShowsTheWarning()
         Dim empty As New TestDatabase
         frMain.StopRequest = False
         frMain.CurrentConnectionString = empty.ConnectionString
         Main = Global.ProjectExplorer.My.MyProject.Forms.frMain
         Main.Show()
-        ' The grid's new row asks BS1 for a task. Mono's BindingSource, given none, then adds a
-        ' blank row of its own, which the main window cannot read.
-        Record.Exception(Sub() Main.BS1.AddNew())
+        Main.gr1.CurrentCell = Main.gr1.Rows(Main.gr1.NewRowIndex).Cells(4)
         Dim warning As frWarning = Nothing
         For i = 1 To 100
             Application.DoEvents()
@@ -82,6 +98,7 @@ Public Class MainWindowTests
         Assert.NotNull(warning)
         warning.Invoke(Sub() warning.Close())
         Assert.Equal(0, TestDatabase.Execute(empty.ConnectionString, "SELECT count(*) FROM PJ_Error"))
+        Assert.False(Main.IsDisposed)
     End Sub
 
     <Fact>
@@ -127,14 +144,15 @@ Public Class MainWindowTests
         Main.BS1.Position = 1
         Scalar("INSERT INTO PJ_Comment (ToError, PrgDirectComment) VALUES (2, N'late')")
         Main.BindingNavigatorDeleteItem.PerformClick()
-        Main.BS1.Position = Main.BS1.Find("i", 3)
+        Main.gr1.CurrentCell = Main.gr1.Rows(Main.gr1.NewRowIndex - 1).Cells(4)
         Main.BindingNavigatorDeleteItem.PerformClick()
+        Application.DoEvents()
         Assert.Equal(3, Scalar("SELECT count(*) FROM PJ_Error"))
-        Assert.Null(Scalar("SELECT i FROM PJ_Error WHERE i = 3"))
+        Assert.Null(Scalar("SELECT i FROM PJ_Error WHERE i = 4"))
         Assert.Equal(2, Boxes.Texts.Count)
         Assert.All(Boxes.Texts, Sub(t) Assert.Equal("По этой записи сохранена переписка. Удалить окончательно ее нельзя.", t))
-        Assert.Equal({"2:,,>,,", "3:,,>,,"}, Journal())
-        Assert.Equal(DataRowState.Deleted, Main.PJ_DS1.PJ_Error(2).RowState)
+        Assert.Equal({"2:,,>,,", "4:,,>,,"}, Journal())
+        Assert.Equal(DataRowState.Deleted, Main.PJ_DS1.PJ_Error(3).RowState)
     End Sub
 
     <Fact>

@@ -1,7 +1,7 @@
 #!/usr/bin/env bash
 # Builds everything, starts the SQL Server stand-in on a fresh data folder and the printer
-# stand-in, runs the tests under Mono, stops the SQL stand-in, and ends with the line
-# "N passed, N failed".
+# stand-in, puts the Internet Explorer stand-in in place, runs the tests under Mono, stops the
+# SQL stand-in, and ends with the line "N passed, N failed".
 set -u
 cd "$(dirname "$0")/.."
 dotnet build ProjectExplorer.sln -nologo -v q || exit 1
@@ -14,6 +14,10 @@ for i in $(seq 100); do (exec 3<>/dev/tcp/127.0.0.1/1433) 2>/dev/null && break; 
 lpstat -r | grep -q 'is running' || cupsd
 for i in $(seq 50); do lpstat -r | grep -q 'is running' && break; sleep 0.2; done
 lpstat -d 2>/dev/null | grep -q ': PDF$' || { lpadmin -p PDF -v cups-pdf:/ -P /usr/share/ppd/cups-pdf/CUPS-PDF_opt.ppd -E && lpadmin -d PDF; }
+# The Internet Explorer stand-in, where Mono finds "C:\Program Files\Internet Explorer\Iexplore.exe"
+# under MONO_IOMAP=all.
+ie="/Program Files/Internet Explorer"
+[ -e "$ie/Iexplore.exe" ] || { mkdir -p "$ie" && cp bin/Iexplore.exe "$ie/"; }
 cd bin
 export MONO_IOMAP=all
 runner=${NUGET_PACKAGES:-$HOME/.nuget/packages}/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe

@@ -13,13 +13,19 @@ Public Class frLog
         SqlConnection1.Close()
         ToolStripComboBox1.SelectedText = CurRow
         PJ_StateLogTA1.Connection.ConnectionString = frMain.CurrentConnectionString
+        ' Mono's grid, left on its new row while Fill resets the list, shows that row only; as in
+        ' frMain, the new row is off during the fill.
+        DataGridView1.AllowUserToAddRows = False
         PJ_StateLogTA1.FillByError(PJ_DS1.PJ_StateLog, CurRow)
+        DataGridView1.AllowUserToAddRows = True
     End Sub
 
     Private Sub ToolStripButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton1.Click
         PJ_DS1.PJ_StateLog.Clear()
         ' The typed text is converted to the task number; text that is not a number throws.
+        DataGridView1.AllowUserToAddRows = False
         PJ_StateLogTA1.FillByError(PJ_DS1.PJ_StateLog, ToolStripComboBox1.Text)
+        DataGridView1.AllowUserToAddRows = True
     End Sub
 
     Private Sub frLog_Resize(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Resize

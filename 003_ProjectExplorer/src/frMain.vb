@@ -19,6 +19,9 @@ Public Class frMain
     End Sub
     Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         NotifyIcon1.Icon = Me.Icon
+        ' Mono scales the grid to its font after the form's first Resize, so the grid lay over the
+        ' navigator: the layout is made again on the scaled sizes.
+        Form1_Resize(Nothing, Nothing)
         ' A missing TrialCount value under LocalMachine marks the first run. The structure
         ' installer is started and the counter is created at 0.
         If My.Computer.Registry.LocalMachine.GetValue("TrialCount") Is Nothing Then
@@ -283,7 +286,11 @@ Public Class frMain
 
 
     Private Sub BindingNavigatorDeleteItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BindingNavigatorDeleteItem.Click
+        ' Mono's grid moves onto its new row when the last task goes, and adds a task there;
+        ' without the new row during the delete it stays on the last task, as Windows' does.
+        gr1.AllowUserToAddRows = False
         WriteToSQL.SQL_DeleteCurrent()
+        gr1.AllowUserToAddRows = True
     End Sub
 
     Private Sub BindingNavigatorAcceptChanges_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BindingNavigatorAcceptChanges.Click
@@ -395,6 +402,28 @@ Public Class frMain
             End Try
         End With
 
+    End Sub
+
+    ''' <summary>
+    ''' Mono's grid asks BS1 for a task of its own once its current cell has entered the new row,
+    ''' and BS1's refusal of the task that BS1_AddingNew adds there ends the program. BS1 takes no
+    ''' new task until that move is over; the new row then adds the task as the navigator's + does
+    ''' (with no icons chosen the add fails as in BS1_AddingNew, with frWarning), and the grid
+    ''' moves onto the last task.
+    ''' </summary>
+    Private Sub gr1_RowEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles gr1.RowEnter
+        If FormLoad Or e.RowIndex <> gr1.NewRowIndex Then Exit Sub
+        BS1.RaiseListChangedEvents = False : BS1.AllowNew = False : BS1.RaiseListChangedEvents = True
+        BeginInvoke(New MethodInvoker(AddressOf NewRowEntered))
+    End Sub
+    Private Sub NewRowEntered()
+        BS1.ResetAllowNew()
+        If Icon31.IsIconSetting(False) Then
+            Call New Threading.Thread(AddressOf WarningMessage).Start()
+        Else
+            Try : BS1.AddNew() : Catch ex As InvalidOperationException : End Try
+        End If
+        If gr1.NewRowIndex > 0 Then gr1.CurrentCell = gr1.Rows(gr1.NewRowIndex - 1).Cells(gr1.CurrentCell.ColumnIndex)
     End Sub
 
     Private Sub gr1_CancelRowEdit(ByVal sender As Object, ByVal e As System.Windows.Forms.QuestionEventArgs) Handles gr1.CancelRowEdit

@@ -4,22 +4,24 @@
 Public Class frProgress
 
     ''' <summary>
-    ''' Its callers end the dialog by aborting its thread. Under Mono a modal dialog disables the
-    ''' forms of every thread and the abort skips both their enabling and the window's end, so
-    ''' both are done here as the abort unwinds; and an abort that Mono loses, when it comes
+    ''' Its callers end the dialog by aborting its thread. Under Mono an abort that lands inside a
+    ''' call to X11 breaks the windows of the other threads (now and then the main window never
+    ''' appeared), so the dialog runs in a Finally block, which an abort waits for, and ends
+    ''' between two messages once the abort is asked for; an abort that Mono loses, when it comes
     ''' before the thread runs, leaves a thread that no longer keeps the program from ending.
     ''' </summary>
     Public Shadows Function ShowDialog() As DialogResult
         Threading.Thread.CurrentThread.IsBackground = True
-        Dim EnabledForms As List(Of Form) = Application.OpenForms.Cast(Of Form).Where(Function(F) F.Enabled).ToList
         Try
-            Return MyBase.ShowDialog()
         Finally
+            Show()
+            While (Threading.Thread.CurrentThread.ThreadState And Threading.ThreadState.AbortRequested) = 0
+                Application.DoEvents()
+                Threading.Thread.Sleep(20)
+            End While
             Dispose()
-            For Each F As Form In EnabledForms
-                F.Enabled = True
-            Next
         End Try
+        Return DialogResult
     End Function
 
 End Class

@@ -19,6 +19,9 @@ Public Class frReconnect
             Catch ex As Exception
             End Try
         Next
+        ' Mono's grid does not size its rows to their text (AutoSizeRowsMode), and its 15-px rows
+        ' show no text: the rows are sized once here.
+        G1.AutoResizeRows()
      
         For iu As Integer = 0 To G1.Rows.Count - 1
             If G1.Rows(iu).Cells(0).Value = frMain.CurrentConnectionString Then
