@@ -39,13 +39,27 @@ Public Class WizardTests
         Return types.Insert("Bug", {1})
     End Function
 
+    ''' <summary>
+    ''' The progress dialog runs on its own thread while the main thread shows its messages and runs
+    ''' the scripts; its bar drawn from another thread broke its painting (a GDI+ exception, with which
+    ''' Mono closed the program's forms from that thread): such a draw, or an exception, fails the test.
+    ''' </summary>
     <Theory>
     <InlineData(True)>
     <InlineData(False)>
     Public Sub CreatesANewDatabaseWithItsTablesAndNamesItInTheConnectionString(version2005 As Boolean)
         Form1.SqlVersion2005 = version2005
         Dim name = "New" & Guid.NewGuid.ToString("N").Substring(0, 8)
-        Step6(Sub(f) f.TextBox1.Text = name)
+        Dim failures As New Concurrent.ConcurrentQueue(Of String)
+        Dim record As Threading.ThreadExceptionEventHandler = Sub(s, e) failures.Enqueue(e.Exception.Message)
+        Boxes.Actions(GetType(frProgress)) = Sub(p) AddHandler DirectCast(p, frProgress).ProgressBar1.Invalidated, Sub() If p.InvokeRequired Then failures.Enqueue("bar drawn from another thread")
+        AddHandler Application.ThreadException, record
+        Try
+            Step6(Sub(f) f.TextBox1.Text = name)
+        Finally
+            RemoveHandler Application.ThreadException, record
+        End Try
+        Assert.Empty(failures)
         Assert.False(Form1.AbortMaster)
         Assert.Equal(name, New SqlConnectionStringBuilder(Form1.SqlConnectionString).InitialCatalog)
         Assert.Equal(1, TablesIn(Form1.SqlConnectionString))

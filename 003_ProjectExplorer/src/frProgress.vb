@@ -4,6 +4,20 @@
 Public Class frProgress
 
     ''' <summary>
+    ''' Mono hands a timer to the thread whose message queue it was started on, or, when that thread
+    ''' has none yet, to the next thread that activates a window. The marquee bar starts its timer as
+    ''' it is made, so DoEvents makes this thread's queue first: else a message box on the main thread
+    ''' took the timer and invalidated the bar from there while this thread painted it (GDI+
+    ''' InvalidParameter in Region.Exclude). A modal dialog disables and enables every enabled form
+    ''' from its own thread too, so this dialog, which takes no input, is disabled from the start.
+    ''' </summary>
+    Public Sub New()
+        Application.DoEvents()
+        InitializeComponent()
+        Enabled = False
+    End Sub
+
+    ''' <summary>
     ''' Its callers end the dialog by aborting its thread. Under Mono an abort that lands inside a
     ''' call to X11 breaks the windows of the other threads (now and then the main window never
     ''' appeared), so the dialog runs in a Finally block, which an abort waits for, and ends
