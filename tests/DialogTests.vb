@@ -257,6 +257,38 @@ Public Class DialogTests
         Assert.Equal(1, Main.PJ_DS1.PJ_Error.Count)
     End Sub
 
+    ''' <summary>
+    ''' A reconnect to a string that does not connect closes the main window, so the program ends:
+    ''' its process, which is why the test runs it in a runner of its own (RECONNECT_CHILD set) and
+    ''' waits for that runner to end within the reconnect.
+    ''' </summary>
+    <Fact>
+    Public Sub AReconnectThatDoesNotConnectEndsTheProgram()
+        If Environment.GetEnvironmentVariable("RECONNECT_CHILD") Is Nothing Then
+            Dim args = Environment.GetCommandLineArgs
+            Dim info As New ProcessStartInfo("mono", String.Format("""{0}"" ""{1}"" -noshadow -method Tests.DialogTests.AReconnectThatDoesNotConnectEndsTheProgram", args(0), args(1))) With {.UseShellExecute = False, .RedirectStandardOutput = True, .RedirectStandardError = True}
+            info.EnvironmentVariables("RECONNECT_CHILD") = "1"
+            Dim output As New Text.StringBuilder
+            Using child = Process.Start(info)
+                AddHandler child.OutputDataReceived, Sub(s, e) output.AppendLine(e.Data)
+                child.BeginOutputReadLine()
+                child.BeginErrorReadLine()
+                Assert.True(child.WaitForExit(60000), "still running: " & output.ToString)
+                Assert.True(child.ExitCode = 0, output.ToString)
+            End Using
+            Exit Sub
+        End If
+        Global.ProjectExplorer.My.MySettings.Default("SQLConnectionString1") = TestDatabase.Server & ";Initial Catalog=Missing" & Db.Name
+        Open()
+        Boxes.Actions(GetType(frReconnect)) = Sub(f)
+                                                  Dim form = CType(f, frReconnect)
+                                                  form.G1.CurrentCell = form.G1.Rows(1).Cells(0)
+                                                  form.Button1.PerformClick()
+                                              End Sub
+        Main.ReconnectToolStripMenuItem.PerformClick()
+        Assert.Fail("the program went on after: " & String.Join(" | ", Boxes.Texts))
+    End Sub
+
     <Fact>
     Public Sub PrintPutsTheRowsPageByPageOnThePrinter()
         For i = 1 To 12

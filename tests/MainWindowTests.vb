@@ -228,5 +228,6 @@ Public Class MainWindowTests
         Main.chTray.Checked = False
         Main.ЗавершениеРаботыToolStripMenuItem.PerformClick()
         Assert.True(Main.IsDisposed)
+        Assert.Null(Main.NotifyIcon1.Icon)
     End Sub
 End Class

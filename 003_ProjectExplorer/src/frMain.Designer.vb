@@ -8,6 +8,9 @@ Partial Class frMain
         If disposing AndAlso components IsNot Nothing Then
             components.Dispose()
         End If
+        ' Mono's NotifyIcon joins no container: left in the tray, it outlived the window, and its
+        ' finalizer, at the program's end, waited on the ended message loop.
+        If disposing Then NotifyIcon1.Dispose()
         MyBase.Dispose(disposing)
     End Sub
 

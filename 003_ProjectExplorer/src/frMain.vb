@@ -580,6 +580,10 @@ Public Class frMain
         If DebugTraceMode Then DebugTrace.Add("Reconnect.")
         Dim reconnectForm As New frReconnect
         reconnectForm.ShowDialog()
+        ' A reconnect that does not connect closes this window inside the dialog's modal loop: Mono
+        ' then sends its quit to the closed window, and the program would run on without one. It
+        ' ends here, as the close of its main window means.
+        If IsDisposed Then End
     End Sub
 
     Private Sub НастройкаToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles НастройкаToolStripMenuItem.Click
