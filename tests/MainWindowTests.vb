@@ -66,27 +66,35 @@ Public Class MainWindowTests
     <Fact>
     Public Sub TheGridsNewRowAddsATaskWithTheChosenIconsAndTakesItsText()
         AddTask("one", 1, 1, 1)
+        AddTask("last", 1, 2, 1)
         Open()
+        Main.gr1.CurrentCell = Main.gr1.Rows(0).Cells(4)
         Choose(2, 1, 2)
         Main.gr1.CurrentCell = Main.gr1.Rows(Main.gr1.NewRowIndex).Cells(4)
         Application.DoEvents()
-        Assert.Equal(2, Main.gr1.CurrentRow.Cells(0).Value)
+        Assert.Equal(3, Main.gr1.CurrentRow.Cells(0).Value)
         Main.gr1.BeginEdit(False)
-        Main.gr1.EditingControl.Text = "two"
+        Main.gr1.EditingControl.Text = "three"
         Main.gr1.EndEdit()
-        Assert.Equal(2, Scalar("SELECT count(*) FROM PJ_Error"))
-        Assert.Equal("two", Scalar("SELECT TesterDirectComment FROM PJ_Error WHERE i = 2"))
-        Assert.Equal(2, Scalar("SELECT ToProject FROM PJ_Error WHERE i = 2"))
-        Assert.Equal({"2:,,>1,2,2"}, Journal())
+        Assert.Equal(3, Scalar("SELECT count(*) FROM PJ_Error"))
+        Assert.Equal("three", Scalar("SELECT TesterDirectComment FROM PJ_Error WHERE i = 3"))
+        Assert.Equal(2, Scalar("SELECT ToProject FROM PJ_Error WHERE i = 3"))
+        Assert.Equal({"3:,,>1,2,2"}, Journal())
     End Sub
 
+    ''' <summary>
+    ''' The new row without icons warns and leaves the grid on it; once icons are added, a click
+    ''' into it there (the click begins an edit of its cell) adds the task, and the task's text is
+    ''' saved when the grid enters the new row again.
+    ''' </summary>
     <Fact>
-    Public Sub TheGridsNewRowInADatabaseWithoutIconsShowsTheWarning()
+    Public Sub TheGridsNewRowInADatabaseWithoutIconsWarnsAndAddsOnceIconsAreAdded()
         Dim empty As New TestDatabase
         frMain.StopRequest = False
         frMain.CurrentConnectionString = empty.ConnectionString
         Main = Global.ProjectExplorer.My.MyProject.Forms.frMain
         Main.Show()
+        Application.DoEvents()
         Main.gr1.CurrentCell = Main.gr1.Rows(Main.gr1.NewRowIndex).Cells(4)
         Dim warning As frWarning = Nothing
         For i = 1 To 100
@@ -96,9 +104,25 @@ Public Class MainWindowTests
             Threading.Thread.Sleep(50)
         Next
         Assert.NotNull(warning)
-        warning.Invoke(Sub() warning.Close())
+        warning.DialogResult = DialogResult.OK
         Assert.Equal(0, TestDatabase.Execute(empty.ConnectionString, "SELECT count(*) FROM PJ_Error"))
         Assert.False(Main.IsDisposed)
+        AddIcons(empty.ConnectionString)
+        For Each kind In {ComboLib.Icon3.RefreshType.OnPro, ComboLib.Icon3.RefreshType.OnProg, ComboLib.Icon3.RefreshType.OnErr}
+            ComboLib.Icon3.OnNew = kind
+            Main.Icon31.AddNewIcon()
+        Next
+        Main.gr1.BeginEdit(False)
+        GridEvent("OnCellClick", 4, Main.gr1.NewRowIndex)
+        Application.DoEvents()
+        Assert.Equal(1, TestDatabase.Execute(empty.ConnectionString, "SELECT count(*) FROM PJ_Error"))
+        Assert.Equal(0, Main.gr1.CurrentCellAddress.Y)
+        Main.gr1.BeginEdit(False)
+        Main.gr1.EditingControl.Text = "Login page fails"
+        Main.gr1.CurrentCell = Main.gr1.Rows(Main.gr1.NewRowIndex).Cells(4)
+        Application.DoEvents()
+        Assert.Equal("Login page fails", TestDatabase.Execute(empty.ConnectionString, "SELECT TesterDirectComment FROM PJ_Error WHERE i = 1"))
+        Assert.Equal(2, TestDatabase.Execute(empty.ConnectionString, "SELECT count(*) FROM PJ_Error"))
     End Sub
 
     <Fact>

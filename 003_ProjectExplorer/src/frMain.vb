@@ -322,6 +322,9 @@ Public Class frMain
     ''' </summary>
     Private Sub BS1_CurrentChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles BS1.CurrentChanged
         If FormLoad Then Exit Sub
+        ' Mono's grid moves BS1 onto the last task as it enters its new row: the selectors keep the
+        ' icons chosen for the task that the new row adds.
+        If gr1.CurrentCellAddress.Y = gr1.NewRowIndex Then Exit Sub
         If BS1.Current Is Nothing Then Exit Sub
         If DebugTraceMode Then DebugTrace.Add("BS1_CurrentChanged. DbKey=" & CType(BS1.Current, DataRowView).Row.Item("i"))
         If Me.PJ_DS1.PJ_Error.Rows.Count = 0 Then Exit Sub
@@ -475,6 +478,10 @@ Public Class frMain
 
     Private Sub gr1_CellClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles gr1.CellClick
         If DebugTraceMode Then DebugTrace.Add("Grid_CellClick. " & "RowIndex=" & e.RowIndex)
+        ' A click into the new row where the grid already stands (after an add without icons) adds
+        ' the task as entering the new row does; the edit that the click began there is cancelled
+        ' and the keys go back to the grid. A click that enters the new row has its add pending.
+        If e.RowIndex = gr1.NewRowIndex AndAlso BS1.AllowNew Then gr1.CancelEdit() : gr1.Focus() : gr1_RowEnter(sender, e)
         With PJ_DS1
             Select Case e.ColumnIndex
                 ' Column 5 opens the details for the row's key. Column 3 is the type icon.
