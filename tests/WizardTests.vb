@@ -104,7 +104,21 @@ Public Class WizardTests
                   f.ComboBox1.SelectedItem = db.Name
               End Sub)
         Assert.True(Form1.AbortMaster)
-        Assert.Contains(Boxes.Texts, Function(t) t.StartsWith("Не удалось создать структуру данных"))
+        Assert.Single(Boxes.Texts, Function(t) t.StartsWith("Не удалось создать структуру данных"))
+        Assert.DoesNotContain("Необходимая для работы структура SQL-данных успешно создана.", Boxes.Texts)
+        Assert.Null(Dialogs.OpenForm(Of Form7))
+    End Sub
+
+    <Fact>
+    Public Sub ANewDatabaseThatCannotBeCreatedGetsNoTablesAndTheWizardGoesBackToForm1()
+        Dim name = "Old" & Guid.NewGuid.ToString("N").Substring(0, 8)
+        TestDatabase.Execute(TestDatabase.Server, "CREATE DATABASE " & name)
+        Step6(Sub(f) f.TextBox1.Text = name)
+        Assert.True(Form1.AbortMaster)
+        Assert.Contains(Boxes.Texts, Function(t) t.StartsWith("Не удалось создать новую базу."))
+        Assert.Throws(Of SqlException)(Function() TablesIn(TestDatabase.Server & ";Initial Catalog=" & name))
+        Assert.DoesNotContain("Необходимая для работы структура SQL-данных успешно создана.", Boxes.Texts)
+        Assert.Null(Dialogs.OpenForm(Of Form7))
     End Sub
 
     <Theory>
@@ -131,29 +145,49 @@ Public Class WizardTests
         Return names
     End Function
 
-    <Fact>
-    Public Sub Form7WritesTheConnectionStringIntoBothConfigFiles()
+    ''' <summary>Form7 left with OK in a folder that holds copies of both config files.</summary>
+    Private Shared Function Step7() As String
         Dim folder = IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid.ToString("N"))
         IO.Directory.CreateDirectory(folder)
         For Each name In {"Reminder.exe.config", "ProjectExplorer.exe.config"}
             IO.File.Copy(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, name), IO.Path.Combine(folder, name))
         Next
+        Return folder
+    End Function
+
+    Private Shared Sub Step7(folder As String)
         Dim saved = Environment.CurrentDirectory
-        Form1.SqlConnectionString = "Data Source=127.0.0.1;Initial Catalog=Chosen;User ID=sa;Password=StandIn1"
         Try
             Environment.CurrentDirectory = folder
-            Dim step7 As New Form7
-            step7.Show()
-            step7.Button1.PerformClick()
+            Dim step7Form As New Form7
+            step7Form.Show()
+            step7Form.Button1.PerformClick()
         Finally
             Environment.CurrentDirectory = saved
         End Try
+    End Sub
+
+    <Fact>
+    Public Sub Form7WritesTheConnectionStringIntoBothConfigFiles()
+        Dim folder = Step7()
+        Form1.SqlConnectionString = "Data Source=127.0.0.1;Initial Catalog=Chosen;User ID=sa;Password=Stand&In<1"
+        Step7(folder)
         Dim reminder As New Xml.XmlDocument, explorer As New Xml.XmlDocument
         reminder.Load(IO.Path.Combine(folder, "Reminder.exe.config"))
         explorer.Load(IO.Path.Combine(folder, "ProjectExplorer.exe.config"))
         Assert.Equal(Form1.SqlConnectionString, reminder.SelectSingleNode("/configuration/applicationSettings/Reminder.My.MySettings/setting[@name='SQLConnectionString']/value").InnerText)
         Assert.Equal(Form1.SqlConnectionString, explorer.SelectSingleNode("/configuration/connectionStrings/add[@name='ProjectExplorer.My.MySettings.SQLConnectionString0']/@connectionString").Value)
         Assert.StartsWith("Строки коннекта к SQL:", Boxes.Texts.Single)
+        Assert.NotNull(Dialogs.OpenForm(Of Form8))
+    End Sub
+
+    <Fact>
+    Public Sub AConfigFileWithoutItsSettingIsLeftToTheUserAndTheWizardGoesOn()
+        Dim folder = Step7()
+        IO.File.WriteAllText(IO.Path.Combine(folder, "Reminder.exe.config"), "<configuration />")
+        Form1.SqlConnectionString = "Data Source=127.0.0.1;Initial Catalog=Chosen;User ID=sa;Password=StandIn1"
+        Step7(folder)
+        Assert.StartsWith("Не удалось вписать строки коннекта к SQL-серверу:", Boxes.Texts.Single)
         Assert.NotNull(Dialogs.OpenForm(Of Form8))
     End Sub
 

@@ -44,11 +44,14 @@ Public Class Form6
                         Application.DoEvents()
                         PrgTTrd.Start()
                         ' The database must exist first, because every script block opens a
-                        ' connection to the chosen catalog, which is the new database.
+                        ' connection to the chosen catalog, which is the new database. When it
+                        ' cannot be created, no block runs.
                         ComboBox1.SelectedIndex = ComboBox1.Items.Add(TextBox1.Text)
                         CreateBase()
                         ParseSQLBatch()
                         PrgTTrd.Abort()
+                        ' A failed step has reported itself and shown Form1 again.
+                        If Form1.AbortMaster Then Exit Sub
                         MsgBox("Необходимая для работы структура SQL-данных успешно создана.", MsgBoxStyle.Information + MsgBoxStyle.OkOnly, "Мастер настройки ProjectExplorer")
                     Else
                         Dim PrgTTrd As New System.Threading.Thread(AddressOf ProgressShow)
@@ -56,6 +59,8 @@ Public Class Form6
                         PrgTTrd.Start()
                         ParseSQLBatch()
                         PrgTTrd.Abort()
+                        ' A failed step has reported itself and shown Form1 again.
+                        If Form1.AbortMaster Then Exit Sub
                         MsgBox("Необходимая для работы структура SQL-данных успешно создана.", MsgBoxStyle.Information + MsgBoxStyle.OkOnly, "Мастер настройки ProjectExplorer")
                     End If
 
@@ -92,8 +97,9 @@ Public Class Form6
         Dim SplitString As String() = SQL_BATCH.Replace("GO", "~").Split("~"c)
 
         For Each SingSQL As String In SplitString
-            ' Empty pieces, such as the one after a trailing GO, are skipped.
-            If SingSQL <> "" Then ExecOneSQL(SingSQL)
+            ' Empty pieces, such as the one after a trailing GO, are skipped, and so is every
+            ' piece after a step that failed.
+            If SingSQL <> "" AndAlso Not Form1.AbortMaster Then ExecOneSQL(SingSQL)
         Next
     End Sub
 
@@ -210,6 +216,7 @@ Public Class Form6
         ComboBox1.Enabled = True
 
         If Connect() Then
+            ComboBox1.Items.Clear()
             Dim DR As Data.SqlClient.SqlDataReader = SqlCommand1.ExecuteReader
             ' The first column of each row is taken as a database name.
             While DR.Read

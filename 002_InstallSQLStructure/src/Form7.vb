@@ -24,9 +24,9 @@ Public Class Form7
                 ' to.
                 XMLDocument1.XmlResolver = Nothing
                 XMLDocument1.Load(Fname1)
-                ' Only the first matching setting value is written. It is assigned as InnerXml, so
-                ' the string is parsed as markup rather than escaped.
-                XMLDocument1.SelectSingleNode("/configuration/applicationSettings/Reminder.My.MySettings/setting/value").InnerXml = Form1.SqlConnectionString
+                ' Only the first matching setting value is written. It is assigned as InnerText, so
+                ' the string is escaped rather than parsed as markup.
+                XMLDocument1.SelectSingleNode("/configuration/applicationSettings/Reminder.My.MySettings/setting/value").InnerText = Form1.SqlConnectionString
                 ' The setting name is read back only for the report message.
                 Dim S1 As String = XMLDocument1.SelectSingleNode("/configuration/applicationSettings/Reminder.My.MySettings/setting/value").ParentNode.Attributes("name").InnerText
                 XMLDocument1.Save(Fname1)
@@ -51,8 +51,9 @@ Public Class Form7
                        "Сейчас была настроена лишь одна строка коннекта, остальные строки коннекта установите сами." & vbCrLf & _
                        "Также поддерживаются шифрованные строки коннекта - за этим модулем обратитесь к автору" & vbCrLf & _
                        "author@mail.example.", MsgBoxStyle.OkOnly + MsgBoxStyle.Information, "Мастер настройки ProjectExplorer")
-            Catch Ex As System.IO.IOException
-                ' If the first file was already saved before the failure, it keeps the new string.
+            Catch Ex As Exception
+                ' A file that cannot be read, parsed, found in its setting or written ends here. If
+                ' the first file was already saved before the failure, it keeps the new string.
                 MsgBox("Не удалось вписать строки коннекта к SQL-серверу:" & vbCrLf & _
                        "(" & Form1.SqlConnectionString & ")" & vbCrLf & _
                        "в указанные конфигурационные файлы:" & vbCrLf & _
