@@ -44,6 +44,10 @@ Public Class DialogTests
         Assert.Equal("http://example.invalid", Scalar("SELECT PrgURLComment FROM PJ_Comment WHERE PrgDirectComment = N'a fix'"))
         Assert.Contains("a fix", form.txMore.Text)
         Assert.Equal("", form.txComment.Text)
+        IO.File.Delete(IO.Path.Combine(IO.Path.GetTempPath(), "log.bin"))
+        Boxes.Answer = DialogResult.No ' the file's line, not the URL's above it
+        DoubleClickLine(form, "log.bin")
+        Assert.Equal(bytes, IO.File.ReadAllBytes(IO.Path.Combine(IO.Path.GetTempPath(), "log.bin")))
     End Sub
 
     <Fact>
@@ -64,6 +68,14 @@ Public Class DialogTests
         Using archive As New IO.Compression.ZipArchive(New IO.MemoryStream(stored))
             Assert.Equal("first log", New IO.StreamReader(archive.GetEntry("a.txt").Open).ReadToEnd)
         End Using
+
+        ' A .zip file chosen after the packing is the one stored.
+        Dim other = IO.Path.Combine(TempFolder(), "other.zip")
+        IO.File.WriteAllBytes(other, {80, 75, 5, 6, 0})
+        Boxes.Files.Enqueue(other)
+        form.btAttach.PerformClick()
+        form.btOK.PerformClick()
+        Assert.Equal(New Byte() {80, 75, 5, 6, 0}, Scalar("SELECT AttachFile FROM PJ_Comment WHERE AttachName = N'other.zip'"))
     End Sub
 
     <Fact>
@@ -74,12 +86,15 @@ Public Class DialogTests
         Dim bytes As Byte() = {1, 2, 3, 0, 255}
         Dim comments As New DS_Definition.PJ_DSTableAdapters.PJ_CommentTableAdapter
         comments.Connection.ConnectionString = Db.ConnectionString
+        comments.Insert(1, "", "a later file", "DOMAIN\ann", New Date(2024, 2, 4), {9}, "later.bin")
         comments.Insert(1, "", "the file", "DOMAIN\ann", New Date(2024, 2, 3, 4, 5, 6, 700), bytes, name)
         Dim form As New More(1)
         form.Show()
         DoubleClickLine(form, name)
         Assert.Equal(bytes, IO.File.ReadAllBytes(IO.Path.Combine(IO.Path.GetTempPath(), name)))
         Assert.Equal({"Нет стандартного приложения для чтения файлов такого типа."}, Boxes.Texts)
+        DoubleClickLine(form, form.txMore.Lines(0))
+        Assert.Single(Boxes.Texts)
     End Sub
 
     <Fact>
@@ -181,10 +196,13 @@ Public Class DialogTests
                                             form.ToolStripComboBox1.Text = "2"
                                             form.ToolStripButton1.PerformClick()
                                             counts.Add(form.DataGridView1.Rows.Cast(Of DataGridViewRow).Count(Function(r) Not r.IsNewRow))
+                                            form.ToolStripComboBox1.Text = "two"
+                                            form.ToolStripButton1.PerformClick()
+                                            counts.Add(form.DataGridView1.Rows.Cast(Of DataGridViewRow).Count(Function(r) Not r.IsNewRow))
                                             form.Close()
                                         End Sub
         Main.ЖурналToolStripMenuItem.PerformClick()
-        Assert.Equal({1, 2}, counts)
+        Assert.Equal({1, 2, 0}, counts)
     End Sub
 
     <Fact>
@@ -216,6 +234,18 @@ Public Class DialogTests
         Main.SaveToolStripMenuItem.PerformClick()
         Assert.Equal(2, Dialogs.OpenForm(Of frDebugSaveChanges).g1.Rows.Cast(Of DataGridViewRow).Count(Function(r) Not r.IsNewRow))
         Dialogs.OpenForm(Of frDebugSaveChanges).Close()
+        ' A deleted task has no binding source or grid index, whatever the task before it had.
+        Main.BS1.Position = 1
+        Main.BindingNavigatorDeleteItem.PerformClick()
+        Main.SaveToolStripMenuItem.PerformClick()
+        Dim deleted = Dialogs.OpenForm(Of frDebugSaveChanges).g1.Rows(1)
+        Assert.Equal("Deleted", deleted.Cells(2).Value)
+        Assert.Null(deleted.Cells(3).Value)
+        Assert.Null(deleted.Cells(4).Value)
+        Dialogs.OpenForm(Of frDebugSaveChanges).Close()
+        ' A filter that leaves no task: the log opens with no current task.
+        Choose(2, 0, 0)
+        Main.btFilter.PerformClick()
         Main.DebugTraceMode = True
         Main.BS1.MoveNext()
         Main.BindingNavigatorAcceptChanges.PerformClick()
@@ -258,15 +288,15 @@ Public Class DialogTests
     End Sub
 
     ''' <summary>
-    ''' A reconnect to a string that does not connect closes the main window, so the program ends:
-    ''' its process, which is why the test runs it in a runner of its own (RECONNECT_CHILD set) and
-    ''' waits for that runner to end within the reconnect.
+    ''' A reconnect to a string that does not connect leaves the program on the database it had. Had
+    ''' the main window reloaded from that string, it would close and the program end: the test runs
+    ''' in a runner of its own (RECONNECT_CHILD set), which must report its one test passed.
     ''' </summary>
     <Fact>
-    Public Sub AReconnectThatDoesNotConnectEndsTheProgram()
+    Public Sub AReconnectThatDoesNotConnectKeepsTheDatabase()
         If Environment.GetEnvironmentVariable("RECONNECT_CHILD") Is Nothing Then
             Dim args = Environment.GetCommandLineArgs
-            Dim info As New ProcessStartInfo("mono", String.Format("""{0}"" ""{1}"" -noshadow -method Tests.DialogTests.AReconnectThatDoesNotConnectEndsTheProgram", args(0), args(1))) With {.UseShellExecute = False, .RedirectStandardOutput = True, .RedirectStandardError = True}
+            Dim info As New ProcessStartInfo("mono", String.Format("""{0}"" ""{1}"" -noshadow -method Tests.DialogTests.AReconnectThatDoesNotConnectKeepsTheDatabase", args(0), args(1))) With {.UseShellExecute = False, .RedirectStandardOutput = True, .RedirectStandardError = True}
             info.EnvironmentVariables("RECONNECT_CHILD") = "1"
             Dim output As New Text.StringBuilder
             Using child = Process.Start(info)
@@ -274,10 +304,11 @@ Public Class DialogTests
                 child.BeginOutputReadLine()
                 child.BeginErrorReadLine()
                 Assert.True(child.WaitForExit(60000), "still running: " & output.ToString)
-                Assert.True(child.ExitCode = 0, output.ToString)
+                Assert.True(output.ToString.Contains("Total: 1, Errors: 0, Failed: 0"), output.ToString)
             End Using
             Exit Sub
         End If
+        AddTask("here", 1, 1, 1)
         Global.ProjectExplorer.My.MySettings.Default("SQLConnectionString1") = TestDatabase.Server & ";Initial Catalog=Missing" & Db.Name
         Open()
         Boxes.Actions(GetType(frReconnect)) = Sub(f)
@@ -286,7 +317,11 @@ Public Class DialogTests
                                                   form.Button1.PerformClick()
                                               End Sub
         Main.ReconnectToolStripMenuItem.PerformClick()
-        Assert.Fail("the program went on after: " & String.Join(" | ", Boxes.Texts))
+        Assert.Equal({"Нет коннекта с SQL-сервером."}, Boxes.Texts)
+        Assert.False(Main.IsDisposed)
+        Assert.Equal(Db.ConnectionString, frMain.CurrentConnectionString)
+        Assert.EndsWith("-" & Db.Name & ")", Main.Text)
+        Assert.Equal("here", Main.PJ_DS1.PJ_Error(0).TesterDirectComment)
     End Sub
 
     <Fact>
@@ -299,6 +334,12 @@ Public Class DialogTests
         IO.Directory.CreateDirectory(folder)
         Dim before = IO.Directory.GetFiles(folder, "*.pdf")
         Main.FontDialog1.Font = New Drawing.Font(Main.Font.FontFamily, 72)
+        ' The font dialog cancelled, then the print dialog: neither prints.
+        Boxes.Answers.Enqueue(DialogResult.Cancel)
+        Main.ПечатьToolStripMenuItem.PerformClick()
+        Boxes.Answers.Enqueue(DialogResult.OK)
+        Boxes.Answers.Enqueue(DialogResult.Cancel)
+        Main.ПечатьToolStripMenuItem.PerformClick()
         Main.ПечатьToolStripMenuItem.PerformClick()
         Dim pages As String() = {}
         WaitFor(Function()
@@ -312,6 +353,7 @@ Public Class DialogTests
         Assert.DoesNotContain("10.t10", pages(0))
         Assert.Contains("10.t10", pages(1))
         Assert.Contains("12.t12", pages(1))
+        Assert.Single(IO.Directory.GetFiles(folder, "*.pdf").Except(before))
     End Sub
 
     Private Shared Function Pdftotext(file As String) As String
@@ -334,7 +376,18 @@ Public Class DialogTests
         frMain.HelloWordHandler(Nothing, EventArgs.Empty)
         Dim hello = Dialogs.OpenForm(Of Hello)
         Assert.True(hello.Visible)
+        Dim whole = Painted(hello, hello.ClientRectangle)
+        Assert.Equal(whole, Painted(hello, New Drawing.Rectangle(0, 0, hello.ClientSize.Width \ 2, hello.ClientSize.Height \ 3)))
         hello.Button1.PerformClick()
         Assert.True(hello.IsDisposed)
     End Sub
+
+    ''' <summary>The form's own painting, with clip as the part to repaint, as PNG bytes.</summary>
+    Private Shared Function Painted(form As Form, clip As Drawing.Rectangle) As Byte()
+        Using picture As New Drawing.Bitmap(form.ClientSize.Width, form.ClientSize.Height), graphics = Drawing.Graphics.FromImage(picture), png As New IO.MemoryStream
+            GetType(Control).GetMethod("OnPaint", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(form, {New PaintEventArgs(graphics, clip)})
+            picture.Save(png, Drawing.Imaging.ImageFormat.Png)
+            Return png.ToArray
+        End Using
+    End Function
 End Class

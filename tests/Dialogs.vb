@@ -3,8 +3,9 @@ Imports System.Windows.Forms
 
 ''' <summary>
 ''' Answers each message box and common dialog that the code under test shows on this thread:
-''' message boxes with Answer (their texts are kept), file dialogs with the next of Files, the
-''' other dialogs with their OK button, and the program's own dialogs by the test's action for
+''' message boxes with the next of Answers or else Answer (their texts are kept), file dialogs with
+''' the next of Files, the other dialogs with their OK button (Cancel when the next of Answers is
+''' Cancel), and the program's own dialogs by the test's action for
 ''' their type (run from the message loop, so that the dialogs they open are answered too). Its
 ''' timer ticks inside the dialog's own modal loop.
 ''' </summary>
@@ -12,6 +13,7 @@ Public Class Dialogs
     Implements IDisposable
     Public ReadOnly Texts As New List(Of String)
     Public Answer As DialogResult = DialogResult.Yes
+    Public ReadOnly Answers As New Queue(Of DialogResult)
     Public ReadOnly Files As New Queue(Of String)
     Public ReadOnly Actions As New Dictionary(Of Type, Action(Of Form))
     Private WithEvents Timer As New Timer With {.Interval = 50}
@@ -30,11 +32,12 @@ Public Class Dialogs
                 f.BeginInvoke(act, f)
             ElseIf f.GetType.Name = "MessageBoxForm" Then
                 Texts.Add(CStr(f.GetType.GetField("msgbox_text", Hidden).GetValue(f)))
-                f.DialogResult = Answer
+                f.DialogResult = If(Answers.Count > 0, Answers.Dequeue, Answer)
             ElseIf f.GetType.Name = "DialogForm" Then
                 Dim owner As Object = f.GetType.GetField("owner", Hidden).GetValue(f)
                 If TypeOf owner Is FileDialog Then Field(Of ComboBox)(owner, "fileNameComboBox").Text = Files.Dequeue
-                For Each name In {"okButton", "openSaveButton", "accept_button"}
+                Dim cancel = Answers.Count > 0 AndAlso Answers.Dequeue = DialogResult.Cancel
+                For Each name In If(cancel, {"cancelButton", "cancel_button"}, {"okButton", "openSaveButton", "accept_button"})
                     Dim button = Field(Of Button)(owner, name)
                     If button IsNot Nothing Then button.PerformClick() : Exit For
                 Next

@@ -155,6 +155,15 @@ Public Class MainWindowTests
         Assert.Equal(1, Scalar("SELECT ToProject FROM PJ_Error WHERE i = 2"))
         Assert.Equal(1, Main.Icon31.CurProjKey)
         Assert.Single(Journal())
+
+        ' The project confirmed and the programmer declined: the task keeps its project too.
+        Boxes.Answers.Enqueue(DialogResult.Yes)
+        Choose(2, 2, 2)
+        Main.btSet.PerformClick()
+        Assert.Equal(1, Main.PJ_DS1.PJ_Error(1).ToProject)
+        Assert.Equal(1, Main.Icon31.CurProjKey)
+        Assert.Equal(1, Scalar("SELECT ToProject FROM PJ_Error WHERE i = 2"))
+        Assert.Single(Journal())
     End Sub
 
     <Fact>
@@ -177,6 +186,8 @@ Public Class MainWindowTests
         Assert.All(Boxes.Texts, Sub(t) Assert.Equal("По этой записи сохранена переписка. Удалить окончательно ее нельзя.", t))
         Assert.Equal({"2:,,>,,", "4:,,>,,"}, Journal())
         Assert.Equal(DataRowState.Deleted, Main.PJ_DS1.PJ_Error(3).RowState)
+        Assert.Equal(DataRowState.Unchanged, Main.PJ_DS1.PJ_Error(1).RowState)
+        Assert.Equal(3, Main.gr1.NewRowIndex)
     End Sub
 
     <Fact>
@@ -228,6 +239,7 @@ Public Class MainWindowTests
     <Fact>
     Public Sub SerialClickModeCyclesTheTypeAndWritesOnceWhenTheMouseLeaves()
         AddTask("one", 1, 1, 1)
+        AddTask("two", 2, 2, 2)
         Open()
         Main.SerialClickMode = True
         GridEvent("OnCellClick", 3, 0)
@@ -239,6 +251,16 @@ Public Class MainWindowTests
         GridEvent("OnCellMouseLeave", 3, 0)
         Assert.Equal(2, Scalar("SELECT ToErrorType FROM PJ_Error WHERE i = 1"))
         Assert.Equal({"1:1,1,1>1,1,2"}, Journal())
+
+        ' Filtered, the grid's first row is the table's second.
+        Choose(2, 0, 0)
+        Main.btFilter.PerformClick()
+        GridEvent("OnCellClick", 3, 0)
+        GridEvent("OnCellClick", 3, 0)
+        GridEvent("OnCellMouseLeave", 3, 0)
+        Assert.Equal(1, Scalar("SELECT ToErrorType FROM PJ_Error WHERE i = 2"))
+        Assert.Equal(2, Scalar("SELECT ToProject FROM PJ_Error WHERE i = 2"))
+        Assert.Equal({"1:1,1,1>1,1,2", "2:2,2,2>2,2,1"}, Journal())
     End Sub
 
     <Fact>

@@ -82,6 +82,7 @@ Public Class Hello
         ButtBackContur.AddEllipse(0, 0, Button1.ClientSize.Width - 1, Button1.ClientSize.Height - 1)
         Dim g As Graphics = Button1.CreateGraphics()
         Button1.Region = New Region(ButtBackContur)
+        AGraphic.Dispose() : g.Dispose()
         ButtStringAlignment.LineAlignment = StringAlignment.Center
         ButtStringAlignment.Alignment = StringAlignment.Center
 
@@ -98,7 +99,7 @@ Public Class Hello
     End Sub
     Private Sub Form1_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles MyBase.Paint
         e.Graphics.FillPath(Kist, FrontContur)
-        e.Graphics.DrawString(GreetingText, ButtFnt, Brushes.WhiteSmoke, CSng(e.ClipRectangle.Width / 2), CSng(e.ClipRectangle.Height / 2 - 10), ButtStringAlignment)
+        e.Graphics.DrawString(GreetingText, ButtFnt, Brushes.WhiteSmoke, CSng(ClientSize.Width / 2), CSng(ClientSize.Height / 2 - 10), ButtStringAlignment)
 
 
         Dim X2 As Integer = 100
@@ -113,7 +114,7 @@ Public Class Hello
     End Sub
     Private Sub Button1_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Button1.Paint
         e.Graphics.FillPath(ButtKist, ButtBackContur)
-        e.Graphics.DrawString("OK", ButtFnt, Brushes.WhiteSmoke, CSng(e.ClipRectangle.Width / 2), CSng(e.ClipRectangle.Height / 2), ButtStringAlignment)
+        e.Graphics.DrawString("OK", ButtFnt, Brushes.WhiteSmoke, CSng(Button1.ClientSize.Width / 2), CSng(Button1.ClientSize.Height / 2), ButtStringAlignment)
     End Sub
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         Me.Close()

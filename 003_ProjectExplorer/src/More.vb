@@ -108,7 +108,7 @@ Public Class More
         ' Последняя строка при этом сдвигается вниз, и в этой строке выделяется пустота
         ' Чтобы среагировать на щелчок в таком случае - приходится брать фактический путь к файлу из предыдущей строки
         Dim LastLine As String = txMore.Lines(ClickLineNumber)
-        Dim PrevLine As String = txMore.Lines(ClickLineNumber - 1)
+        Dim PrevLine As String = If(ClickLineNumber > 0, txMore.Lines(ClickLineNumber - 1), "")
         If LastLine = "" And PrevLine = "" Then
             MsgBox("Непонятный баг выделения пустой строки." & vbCrLf & _
                 "CharIndexFromPosition=" & txMore.GetCharIndexFromPosition(PT) & vbCrLf & _
@@ -176,7 +176,7 @@ Public Class More
                                 SqlConnection1.Open()
                                 SqlCommand1.CommandText = "SELECT AttachFile " & _
                                     " FROM PJ_Comment" & _
-                                    " WHERE  (ToError = " & CurRow.ToString & ") AND (PrgSignature = @PrgSignature) AND (datediff(s,PrgDate, @PrgDate)<1)"
+                                    " WHERE  (ToError = " & CurRow.ToString & ") AND (PrgSignature = @PrgSignature) AND (datediff(s,PrgDate, @PrgDate)=0)"
                                 If SqlCommand1.Parameters.Contains("PrgSignature") Then
                                     SqlCommand1.Parameters("PrgSignature").Value = PrgSignature
                                 Else
@@ -242,6 +242,7 @@ Public Class More
             MsgBox("Возможна обработка файлов длиной не более 10000000 байт")
         End If
         txAttach.Text = System.IO.Path.GetFileName(OpenFileDialog1.FileName)
+        ZipFile = "" ' Выбранный файл заменяет ранее упакованный архив
     End Sub
 
     ' Пользователь выбрал кнопку Ок - сохраняем введенный "расширенный" комментарий в базе
@@ -249,6 +250,7 @@ Public Class More
     ' В случае имени вложения - само вложение передаём в базу в виде бинарного потока.
     Private Sub btOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btOK.Click
         If txComment.TextLength > 0 Or txURL.TextLength > 0 Or txAttach.TextLength > 0 Then
+            Dim PrgDate As Date = Now ' Одна дата для записи и для заголовка, по которому вложение находится
             If txAttach.TextLength > 0 Then 'загружаем файл во вложение
                 'Чтобы вложение было автоматически упаковано из папки в ZIP - должен быть соблюдён набор комплексных условий.
                 'Сначала формируется архив - в этом методе выставляются глобальные переменные ZipFile и FolderBrowserDialog1.SelectedPath
@@ -261,19 +263,19 @@ Public Class More
                     Dim AttachData(FileLen(ZipFile) - 1) As Byte
                     S1.Read(AttachData, 0, FileLen(ZipFile))
                     S1.Close()
-                    PJ_CommentTA1.Insert(CurRow, txURL.Text, txComment.Text, Environment.UserDomainName & "\" & Environment.UserName, Now, AttachData, txAttach.Text)
+                    PJ_CommentTA1.Insert(CurRow, txURL.Text, txComment.Text, Environment.UserDomainName & "\" & Environment.UserName, PrgDate, AttachData, txAttach.Text)
                 Else ' В текушем файловом пути к вложению нет признака ZIP - просто добавляем вложение.
                     Dim S1 As New System.IO.FileStream(OpenFileDialog1.FileName, System.IO.FileMode.Open, System.IO.FileAccess.Read, System.IO.FileShare.Read, 1000)
                     Dim AttachData(FileLen(OpenFileDialog1.FileName) - 1) As Byte
                     S1.Read(AttachData, 0, FileLen(OpenFileDialog1.FileName))
                     S1.Close()
-                    PJ_CommentTA1.Insert(CurRow, txURL.Text, txComment.Text, Environment.UserDomainName & "\" & Environment.UserName, Now, AttachData, txAttach.Text)
+                    PJ_CommentTA1.Insert(CurRow, txURL.Text, txComment.Text, Environment.UserDomainName & "\" & Environment.UserName, PrgDate, AttachData, txAttach.Text)
                 End If
             Else
                 ' Вложения нет - просто добавим текст и адрес.
-                PJ_CommentTA1.Insert(CurRow, txURL.Text, txComment.Text, Environment.UserDomainName & "\" & Environment.UserName, Now, Nothing, "")
+                PJ_CommentTA1.Insert(CurRow, txURL.Text, txComment.Text, Environment.UserDomainName & "\" & Environment.UserName, PrgDate, Nothing, "")
             End If
-            RichAppend(txMore, Environment.UserDomainName & "\" & Environment.UserName & vbCrLf, FontStyle.Bold)
+            RichAppend(txMore, Environment.UserDomainName & "\" & Environment.UserName & " (" & PrgDate & ") :" & vbCrLf, FontStyle.Bold)
             RichAppend(txMore, txComment.Text & vbCrLf, FontStyle.Regular)
             RichAppend(txMore, txURL.Text & vbCrLf, FontStyle.Underline)
             RichAppend(txMore, txAttach.Text & vbCrLf, FontStyle.Underline)

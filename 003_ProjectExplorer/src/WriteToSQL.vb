@@ -133,7 +133,7 @@ Module WriteToSQL
 
     Try
       ' The database delete uses only the key. The dataset row is removed afterwards by the loop
-      ' below.
+      ' below, once the database delete has gone through.
       frMain.PJ_ErrorTA1.DeleteErrRecord(I)
     Catch ex As SqlClient.SqlException
       ' SQL Server error 547 is a constraint conflict. It is reported to the user as the same case
@@ -159,6 +159,8 @@ Module WriteToSQL
           Application.Exit()
         End If
       End If
+      ' The record is still in the database, so the dataset keeps its row.
+      Exit Sub
     End Try
     'удаление записи из датасета
     For i2 As Integer = 0 To frMain.PJ_DS1.PJ_Error.Rows.Count - 1
@@ -239,7 +241,7 @@ Module WriteToSQL
     Dim PD As PJ_DS = frMain.PJ_DS1
 
     Try
-      If IsDBNull(NewRow.CreateSignature) Then
+      If NewRow.IsCreateSignatureNull Then
         NewRow.CreateSignature = System.Environment.UserDomainName & "\" & System.Environment.UserName
       End If
       ' An unset Date is the default value, 1/1/0001 with unspecified kind, and its ToBinary is 0,
@@ -290,11 +292,10 @@ Module WriteToSQL
 
     For i2 As Integer = 0 To frMain.gr1.Rows.Count - 1
       ' The grid row whose first cell holds 9999999 is the one still waiting for its database key.
-      ' Only the first such row is filled, and its icon column, cell 3, gets the first
-      ' PJ_ErrorType icon.
+      ' Only the first such row is filled, and its icon column, cell 3, gets the row's type icon.
       If frMain.gr1.Rows(i2).Cells(0).Value = 9999999 Then
         frMain.gr1.Rows(i2).Cells(0).Value = I
-        frMain.gr1.Rows(i2).Cells(3).Value = PD.PJ_ErrorType(0).ErrorIcon
+        frMain.gr1.Rows(i2).Cells(3).Value = NewRow.ErrorIcon
         Exit For
       End If
     Next

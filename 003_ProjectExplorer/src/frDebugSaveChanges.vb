@@ -13,7 +13,7 @@ Public Class frDebugSaveChanges
 
         ' The status bar shows the current view's filter, which explains records with no binding
         ' source index.
-        If Not Current.DataView.RowFilter Is Nothing Then
+        If Current IsNot Nothing AndAlso Not Current.DataView.RowFilter Is Nothing Then
             Me.ToolStripStatusLabel1.Text = Current.DataView.RowFilter
         End If
 
@@ -27,6 +27,7 @@ Public Class frDebugSaveChanges
                 Case DataRowState.Deleted
                     row(0) = "nothing"
                     row(2) = "Deleted"
+                    row(3) = Nothing : row(4) = Nothing
 
                 Case DataRowState.Added
                     row(0) = frMain_PJ_DS1.PJ_Error.Rows(i)("i").ToString
@@ -83,7 +84,7 @@ FoundInGrid:
 
 
                 ' Highlights the record that is current in the binding source.
-                If CType(frMain.BS1.Current, DataRowView).Row("i") = frMain_PJ_DS1.PJ_Error.Rows(i)("i") Then
+                If Current IsNot Nothing AndAlso Current.Row("i") = frMain_PJ_DS1.PJ_Error.Rows(i)("i") Then
                     With Me.g1
                         .Rows(.Rows.Count - 1).Cells(0).Style.BackColor = Color.Aqua
                         .Rows(.Rows.Count - 1).Cells(1).Style.BackColor = Color.Aqua

@@ -22,9 +22,10 @@ Public Class frLog
 
     Private Sub ToolStripButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton1.Click
         PJ_DS1.PJ_StateLog.Clear()
-        ' The typed text is converted to the task number; text that is not a number throws.
+        ' The typed text is read as the task number; text that is not a number reads as 0, which
+        ' no task has.
         DataGridView1.AllowUserToAddRows = False
-        PJ_StateLogTA1.FillByError(PJ_DS1.PJ_StateLog, ToolStripComboBox1.Text)
+        PJ_StateLogTA1.FillByError(PJ_DS1.PJ_StateLog, Val(ToolStripComboBox1.Text))
         DataGridView1.AllowUserToAddRows = True
     End Sub
 

@@ -186,6 +186,7 @@ Public Class frMain
             ' The previous keys are captured before any assignment, so that SQL_UpdateIcon
             ' receives the old and the new values together.
             SetCurrentProgProjTypeForStatistic(RowIndex)
+            Dim OldProjIcon As Object = .PJ_Error(RowIndex)("ProjectIcon")
             If .PJ_Error(RowIndex).ToProject <> Icon31.CurProjKey Then
                 Dim answer As Integer = MsgBox("Вы действительно хотите сменить проект?", MsgBoxStyle.YesNo)
                 ' 6 is MsgBoxResult.Yes. Declining resets the selectors from the current row and
@@ -205,6 +206,8 @@ Public Class frMain
                     .PJ_Error(RowIndex).ToProgrammer = Icon31.CurProgKey
                     .PJ_Error(RowIndex).ProgrammerIcon = Icon31.CurProgIcon
                 Else
+                    ' A project change confirmed above is abandoned with the rest.
+                    If .PJ_Error(RowIndex).ToProject <> OldProj Then .PJ_Error(RowIndex).ToProject = OldProj : .PJ_Error(RowIndex)("ProjectIcon") = OldProjIcon
                     Me.BS1_CurrentChanged(Nothing, Nothing)
                     Exit Sub
                 End If
@@ -223,22 +226,22 @@ Public Class frMain
     Dim Oldtype As Integer
     ''' <summary>
     ''' Stores the row's current programmer, project and type keys in OldProg, OldProj and Oldtype.
-    ''' A value the check treats as DBNull is stored as -1.
+    ''' A null column is stored as -1.
     ''' </summary>
     Private Sub SetCurrentProgProjTypeForStatistic(ByVal DataSetIndex)
         With PJ_DS1
-            If CType(.PJ_Error.Item(DataSetIndex).ToProgrammer, String).GetType.ToString = "System.DBNull" Then
+            If .PJ_Error.Item(DataSetIndex).IsToProgrammerNull Then
                 OldProg = -1
             Else
                 OldProg = .PJ_Error.Item(DataSetIndex).ToProgrammer
                 OldProg = CType(BS1.Current, DataRowView).Row.Item("ToProgrammer")
             End If
-            If CType(.PJ_Error.Item(DataSetIndex).ToProject, String).GetType.ToString = "System.DBNull" Then
+            If .PJ_Error.Item(DataSetIndex).IsToProjectNull Then
                 OldProj = -1
             Else
                 OldProj = .PJ_Error.Item(DataSetIndex).ToProject
             End If
-            If CType(.PJ_Error.Item(DataSetIndex).ToErrorType, String).GetType.ToString = "System.DBNull" Then
+            If .PJ_Error.Item(DataSetIndex).IsToErrorTypeNull Then
                 Oldtype = -1
             Else
                 Oldtype = .PJ_Error.Item(DataSetIndex).ToErrorType
@@ -384,8 +387,9 @@ Public Class frMain
             newRow("ToProject") = Icon31.CurProjKey
             newRow("ProjectIcon") = Icon31.CurProjIcon
             newRow("ToErrorType") = Icon31.CurTypeKey
-            ' Without a type icon the row falls back to the first type row and key 1.
-            If Icon31.CurTypeIcon Is Nothing Then newRow("ErrorIcon") = .PJ_ErrorType.Item(0).ErrorIcon : newRow("ToErrorType") = 1
+            ' Without a type icon the row falls back to the first type row and key 1; otherwise it
+            ' takes the chosen type's icon.
+            If Icon31.CurTypeIcon Is Nothing Then newRow("ErrorIcon") = .PJ_ErrorType.Item(0).ErrorIcon : newRow("ToErrorType") = 1 Else newRow("ErrorIcon") = Icon31.CurTypeIcon
             newRow("CommentIcon") = CommentNo.ToArray
             newRow("TesterDirectComment") = ""
             newRow("CreateSignature") = Environment.UserDomainName & "\" & Environment.UserName
@@ -496,7 +500,7 @@ Public Class frMain
                         SerialClick = True
                         ' The old values are captured only on the first click of a series, so the
                         ' later write records the state from before the cycling began.
-                        If SerialClickCount = 0 Then SetCurrentProgProjTypeForStatistic(e.RowIndex)
+                        If SerialClickCount = 0 Then SetCurrentProgProjTypeForStatistic(.PJ_Error.Rows.IndexOf(CType(gr1.Rows(e.RowIndex).DataBoundItem, DataRowView).Row))
                         SerialClickCount += 1
                         For i As Integer = 0 To .PJ_Error.Count - 1
                             If .PJ_Error.Item(i).RowState = DataRowState.Deleted Then Continue For
@@ -519,7 +523,7 @@ Public Class frMain
         If SerialClick And SerialClickMode And e.ColumnIndex = 3 Then
             SerialClick = False
             SerialClickCount = 0
-            WriteToSQL.SQL_UpdateIcon(gr1.Rows(e.RowIndex).Cells(0).Value, e.RowIndex, OldProg, OldProj, Oldtype)
+            WriteToSQL.SQL_UpdateIcon(gr1.Rows(e.RowIndex).Cells(0).Value, PJ_DS1.PJ_Error.Rows.IndexOf(CType(gr1.Rows(e.RowIndex).DataBoundItem, DataRowView).Row), OldProg, OldProj, Oldtype)
         End If
 
     End Sub
@@ -556,7 +560,7 @@ Public Class frMain
 
     Private Sub ЖурналToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ЖурналToolStripMenuItem.Click
         If DebugTraceMode Then DebugTrace.Add("Журнал.")
-        Dim logForm As New frLog(gr1.CurrentRow.Cells(0).Value)
+        Dim logForm As New frLog(If(gr1.CurrentRow Is Nothing, 0, gr1.CurrentRow.Cells(0).Value))
         logForm.ShowDialog()
     End Sub
 
@@ -587,7 +591,7 @@ Public Class frMain
         If DebugTraceMode Then DebugTrace.Add("Reconnect.")
         Dim reconnectForm As New frReconnect
         reconnectForm.ShowDialog()
-        ' A reconnect that does not connect closes this window inside the dialog's modal loop: Mono
+        ' A reload that does not connect closes this window inside the dialog's modal loop: Mono
         ' then sends its quit to the closed window, and the program would run on without one. It
         ' ends here, as the close of its main window means.
         If IsDisposed Then End
@@ -612,10 +616,10 @@ Public Class frMain
     Private WithEvents MyPrintDoc As System.Drawing.Printing.PrintDocument
     Private MyPrintFnt As Font
     Private Sub ПечатьToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ПечатьToolStripMenuItem.Click
-        FontDialog1.ShowDialog()
+        If FontDialog1.ShowDialog() <> DialogResult.OK Then Exit Sub
         MyPrintFnt = FontDialog1.Font : MyPrintDoc = New Printing.PrintDocument
         PrintDialog1.Document = MyPrintDoc
-        PrintDialog1.ShowDialog()
+        If PrintDialog1.ShowDialog() <> DialogResult.OK Then Exit Sub
         MyPrintDoc.Print()
     End Sub
 
@@ -701,17 +705,18 @@ Public Class frMain
     ''' Draws the row number in the row header. It is red when the key in column 0 appears in either
     ''' find table, and gray otherwise.
     ''' </summary>
+    Private RowNumberFont As New Font(FontFamily.GenericMonospace, 10)
     Private Sub gr1_RowPostPaint(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewRowPostPaintEventArgs) Handles gr1.RowPostPaint
         For i As Integer = 0 To FindNameKey.Rows.Count - 1
-            If gr1.Rows(e.RowIndex).Cells(0).Value = FindNameKey.Rows(i)(0) Then e.Graphics.DrawString(e.RowIndex.ToString, New Font(FontFamily.GenericMonospace, 10), Brushes.Red, 10, e.RowBounds.Y) : Exit Sub
+            If gr1.Rows(e.RowIndex).Cells(0).Value = FindNameKey.Rows(i)(0) Then e.Graphics.DrawString(e.RowIndex.ToString, RowNumberFont, Brushes.Red, 10, e.RowBounds.Y) : Exit Sub
         Next
 
 
         For i As Integer = 0 To FindComKey.Rows.Count - 1
-            If gr1.Rows(e.RowIndex).Cells(0).Value = FindComKey.Rows(i)(0) Then e.Graphics.DrawString(e.RowIndex.ToString, New Font(FontFamily.GenericMonospace, 10), Brushes.Red, 10, e.RowBounds.Y) : Exit Sub
+            If gr1.Rows(e.RowIndex).Cells(0).Value = FindComKey.Rows(i)(0) Then e.Graphics.DrawString(e.RowIndex.ToString, RowNumberFont, Brushes.Red, 10, e.RowBounds.Y) : Exit Sub
         Next
 
-        e.Graphics.DrawString(e.RowIndex.ToString, New Font(FontFamily.GenericMonospace, 10), Brushes.DarkGray, 10, e.RowBounds.Y)
+        e.Graphics.DrawString(e.RowIndex.ToString, RowNumberFont, Brushes.DarkGray, 10, e.RowBounds.Y)
 
     End Sub
 
@@ -719,10 +724,13 @@ Public Class frMain
     ''' The three icon column headers have empty text, so their icons are painted over the header.
     ''' With column 0 at 37, the first icon sits at x = 83.
     ''' </summary>
+    Private ProjHeaderIcon As New Icon(My.Resources.ProjIcon, 16, 16)
+    Private ProgHeaderIcon As New Icon(My.Resources.ProgIcon, 16, 16)
+    Private ErrHeaderIcon As New Icon(My.Resources.ErrIcon, 16, 16)
     Private Sub gr1_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles gr1.Paint
-        e.Graphics.DrawIcon(New Icon(My.Resources.ProjIcon, 16, 16), gr1.Columns(0).Width + 46, 3)
-        e.Graphics.DrawIcon(New Icon(My.Resources.ProgIcon, 16, 16), gr1.Columns(0).Width + gr1.Columns(1).Width + 46, 3)
-        e.Graphics.DrawIcon(New Icon(My.Resources.ErrIcon, 16, 16), gr1.Columns(0).Width + gr1.Columns(1).Width + _
+        e.Graphics.DrawIcon(ProjHeaderIcon, gr1.Columns(0).Width + 46, 3)
+        e.Graphics.DrawIcon(ProgHeaderIcon, gr1.Columns(0).Width + gr1.Columns(1).Width + 46, 3)
+        e.Graphics.DrawIcon(ErrHeaderIcon, gr1.Columns(0).Width + gr1.Columns(1).Width + _
                             gr1.Columns(2).Width + 46, 3)
     End Sub
     ''' <summary>

@@ -29,8 +29,13 @@ Public Class frNew
         Dim img As New System.Drawing.Icon(OpenFileDialog1.FileName)
         ' Takes the image in the file whose size is closest to 16×16.
         Dim img16 As New System.Drawing.Icon(img, 16, 16)
+        img.Dispose()
+        If btIcon.Image IsNot Nothing Then btIcon.Image.Dispose()
         btIcon.Image = img16.ToBitmap
+        ' An icon picked before is replaced whole, whatever its length.
+        IconStream.SetLength(0)
         img16.Save(IconStream)
+        img16.Dispose()
         IconStream.Position = 0
     End Sub
 

@@ -30,7 +30,7 @@ Public Class frReconnect
         Next
         NewConnect()
     End Sub
-    Private Sub NewConnect()
+    Private Function NewConnect() As Boolean
         Try
             Dim con As SqlConnection = New SqlConnection(CStr(frMain.CurrentConnectionString))
             con.Open()
@@ -38,11 +38,13 @@ Public Class frReconnect
             Me.Text = DesignTimeCaption + " (" + CType(con.DataSource.ToString, String) _
                 + "-" + CType(con.Database.ToString, String) + ")"
             con.Close()
+            Return True
         Catch ex As SqlException
             MsgBox("Нет коннекта с SQL-сервером.")
             Me.Close()
+            Return False
         End Try
-    End Sub
+    End Function
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         ' The adapters' connections are closed before the current string changes.
@@ -54,9 +56,11 @@ Public Class frReconnect
         frMain.PJ_StateLogTA1.Connection.Close()
         frMain.FindTableAdapter1.Connection.Close()
 
+        Dim previous As String = frMain.CurrentConnectionString
         frMain.CurrentConnectionString = G1.CurrentRow.Cells(0).Value
 
-        NewConnect()
+        ' A string that does not connect leaves the program on the one it had.
+        If Not NewConnect() Then frMain.CurrentConnectionString = previous : Exit Sub
 
         Dim i As Integer = G1.CurrentRow.Index
         ' Every highlight is cleared first, so only the chosen row stays marked.
