@@ -48,14 +48,14 @@ Public Class Hello
 
     Public Sub New()
         InitializeComponent()
-        AddHandler Me.MouseDown, AddressOf Form1_MouseDown
+        AddHandler Me.MouseDown, AddressOf Hello_MouseDown
     End Sub
 
     Private Sub Hello_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
         Me.Invalidate()
     End Sub
 
-    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Hello_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         ' Read is called once, so at most 200001 bytes of the sound reach the temp file.
         Dim Buffer(200000) As Byte
@@ -97,7 +97,7 @@ Public Class Hello
         Meta1.RotateFlip(RotateFlipType.RotateNoneFlipX)
 
     End Sub
-    Private Sub Form1_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles MyBase.Paint
+    Private Sub Hello_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles MyBase.Paint
         e.Graphics.FillPath(Kist, FrontContur)
         e.Graphics.DrawString(GreetingText, ButtFnt, Brushes.WhiteSmoke, CSng(ClientSize.Width / 2), CSng(ClientSize.Height / 2 - 10), ButtStringAlignment)
 
@@ -120,17 +120,17 @@ Public Class Hello
         Me.Close()
     End Sub
     ''' <summary>
-    ''' The borderless form is dragged by its body: the grab point is kept for Form1_MouseMove.
+    ''' The borderless form is dragged by its body: the grab point is kept for Hello_MouseMove.
     ''' </summary>
-    Private Sub Form1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Hello_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
         FormMoving = True
         StartPoint = New Point(e.X, e.Y)
     End Sub
-    Private Sub Form1_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Me.MouseUp
+    Private Sub Hello_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Me.MouseUp
         FormMoving = False
     End Sub
 
-    Private Sub Form1_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Me.MouseMove
+    Private Sub Hello_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Me.MouseMove
         If FormMoving Then
             Dim p As New Point(e.X, e.Y)
             p = Me.PointToScreen(p)

@@ -6,22 +6,22 @@ Public Class frMain
 
     ''' <summary>
     ''' Setting FormLoad makes the CurrentChanged, RowsAdded and FormClosing handlers skip while
-    ''' Form1_Load refills the tables with CurrentConnectionString.
+    ''' frMain_Load refills the tables with CurrentConnectionString.
     ''' </summary>
     Public Sub NewConnect()
         If DebugTraceMode Then DebugTrace.Add("NewConnect.")
         FormLoad = True
-        Form1_Load(Nothing, Nothing)
+        frMain_Load(Nothing, Nothing)
 
     End Sub
     Private Sub frMain_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
         Me.Refresh()
     End Sub
-    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frMain_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         NotifyIcon1.Icon = Me.Icon
         ' Mono scales the grid to its font after the form's first Resize, so the grid lay over the
         ' navigator: the layout is made again on the scaled sizes.
-        Form1_Resize(Nothing, Nothing)
+        frMain_Resize(Nothing, Nothing)
         ' A missing TrialCount value under LocalMachine marks the first run. The structure
         ' installer is started and the counter is created at 0.
         If My.Computer.Registry.LocalMachine.GetValue("TrialCount") Is Nothing Then
@@ -669,7 +669,7 @@ Public Class frMain
     ''' The size is left alone while minimized. Otherwise a minimum of 750 by 300 is kept, and the
     ''' tray box and selectors are aligned with the navigator.
     ''' </summary>
-    Private Sub Form1_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
+    Private Sub frMain_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
         If WindowState = FormWindowState.Minimized Then Exit Sub
         If Me.Width < 750 Then Me.Width = 750
         If Me.Height < 300 Then Me.Height = 300
@@ -734,7 +734,7 @@ Public Class frMain
                             gr1.Columns(2).Width + 46, 3)
     End Sub
     ''' <summary>
-    ''' These streams hold the comment icons encoded in Form1_Load. New rows copy them with ToArray.
+    ''' These streams hold the comment icons encoded in frMain_Load. New rows copy them with ToArray.
     ''' </summary>
     Public CommentYes As New System.IO.MemoryStream
     Public CommentNo As New System.IO.MemoryStream
@@ -746,7 +746,7 @@ Public Class frMain
     End Sub
     ''' <summary>
     ''' Starts as True so that handlers raised during InitializeComponent and the first Fill return
-    ''' early. It is cleared only at the end of Form1_Load.
+    ''' early. It is cleared only at the end of frMain_Load.
     ''' </summary>
     Public FormLoad As Boolean = True
 End Class
