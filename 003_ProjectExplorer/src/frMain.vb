@@ -189,9 +189,9 @@ Public Class frMain
             Dim OldProjIcon As Object = .PJ_Error(RowIndex)("ProjectIcon")
             If .PJ_Error(RowIndex).ToProject <> Icon31.CurProjKey Then
                 Dim answer As Integer = MsgBox("Вы действительно хотите сменить проект?", MsgBoxStyle.YesNo)
-                ' 6 is MsgBoxResult.Yes. Declining resets the selectors from the current row and
-                ' abandons the whole change, including the type.
-                If answer = 6 Then
+                ' Declining resets the selectors from the current row and abandons the whole change,
+                ' including the type.
+                If answer = MsgBoxResult.Yes Then
                     .PJ_Error(RowIndex).ToProject = Icon31.CurProjKey
                     .PJ_Error(RowIndex).ProjectIcon = Icon31.CurProjIcon
                 Else
@@ -202,7 +202,7 @@ Public Class frMain
 
             If .PJ_Error(RowIndex).ToProgrammer <> Icon31.CurProgKey Then
                 Dim answer As Integer = MsgBox("Вы действительно хотите сменить программиста?", MsgBoxStyle.YesNo)
-                If answer = 6 Then
+                If answer = MsgBoxResult.Yes Then
                     .PJ_Error(RowIndex).ToProgrammer = Icon31.CurProgKey
                     .PJ_Error(RowIndex).ProgrammerIcon = Icon31.CurProgIcon
                 Else
