@@ -49,7 +49,7 @@ Public Class More
         If DesignTimeCaption = "" Then
             DesignTimeCaption = Me.Text
         End If
-        Me.Text = DesignTimeCaption & " (" & SqlConnection1.DataSource.ToString & "-" & SqlConnection1.Database.ToString & ")"
+        Me.Text = DesignTimeCaption & " (" & SqlConnection1.DataSource & "-" & SqlConnection1.Database & ")"
 
         ' получаем полный текст уже завёрнутого сценария
         SqlCommand2.CommandText = "select CreateSignature,CreateDate,TesterDirectComment from PJ_Error where i=" & CurRow.ToString
@@ -303,7 +303,7 @@ Public Class More
     End Sub
 
     Private Sub FileSystemWatcher1_Changed(ByVal sender As Object, ByVal e As System.IO.FileSystemEventArgs) Handles FileSystemWatcher1.Changed
-        txAttach.Text = System.IO.Path.GetFileName(FolderBrowserDialog1.SelectedPath).ToString & ".ZIP"
+        txAttach.Text = System.IO.Path.GetFileName(FolderBrowserDialog1.SelectedPath) & ".ZIP"
 
 
     End Sub

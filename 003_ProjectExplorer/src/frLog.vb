@@ -4,7 +4,7 @@ Public Class frLog
         SqlConnection1.ConnectionString = frMain.CurrentConnectionString
         SqlConnection1.Open()
         If DesignTimeCaption = "" Then DesignTimeCaption = Me.Text
-        Me.Text = DesignTimeCaption & " (" + SqlConnection1.DataSource.ToString + "-" + SqlConnection1.Database.ToString + ")"
+        Me.Text = DesignTimeCaption & " (" + SqlConnection1.DataSource + "-" + SqlConnection1.Database + ")"
         Dim SDR As SqlClient.SqlDataReader = SqlCommand1.ExecuteReader
         While SDR.Read
             ToolStripComboBox1.Items.Add(SDR.GetInt32(0))

@@ -42,7 +42,7 @@ Public Class frMain
             ' instead of appending another. The result looks like "ProjectExplorer 1.0
             ' (server-database)".
             If DesignTimeCaption = "" Then DesignTimeCaption = Me.Text
-            Me.Text = DesignTimeCaption & " (" & conn.DataSource.ToString & "-" & conn.Database.ToString & ")"
+            Me.Text = DesignTimeCaption & " (" & conn.DataSource & "-" & conn.Database & ")"
             NotifyIcon1.Text = Me.Text
             conn.Close()
         Catch ex As SqlClient.SqlException
@@ -100,7 +100,7 @@ Public Class frMain
                 PJ_DS1.PJ_Error.AcceptChanges()
             Catch ex As SqlClient.SqlException
                 StopRequest = True
-                MsgBox("Невозможно загрузить данные из SQL-сервера <" & PJ_ErrorTA1.Connection.ConnectionString.ToString & ">." & vbCrLf & ex.Message, MsgBoxStyle.Critical)
+                MsgBox("Невозможно загрузить данные из SQL-сервера <" & PJ_ErrorTA1.Connection.ConnectionString & ">." & vbCrLf & ex.Message, MsgBoxStyle.Critical)
                 Application.Exit()
                 Exit Sub
             End Try

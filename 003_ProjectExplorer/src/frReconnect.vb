@@ -35,8 +35,7 @@ Public Class frReconnect
             Dim con As SqlConnection = New SqlConnection(CStr(frMain.CurrentConnectionString))
             con.Open()
             If DesignTimeCaption = "" Then DesignTimeCaption = Me.Text
-            Me.Text = DesignTimeCaption + " (" + CType(con.DataSource.ToString, String) _
-                + "-" + CType(con.Database.ToString, String) + ")"
+            Me.Text = DesignTimeCaption + " (" + con.DataSource + "-" + con.Database + ")"
             con.Close()
             Return True
         Catch ex As SqlException
