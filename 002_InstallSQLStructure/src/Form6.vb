@@ -13,7 +13,7 @@ Public Class Form6
     ''' One builder shared by every step. Connect fills in the server and credentials, and later
     ''' steps change only InitialCatalog, so it holds whatever catalog the last step set.
     ''' </summary>
-    Dim X As New System.Data.SqlClient.SqlConnectionStringBuilder
+    Dim ConnectionBuilder As New System.Data.SqlClient.SqlConnectionStringBuilder
 
     Private Sub Form6_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
         If OK_Press Then
@@ -24,8 +24,8 @@ Public Class Form6
                     ' Connect leaves the connection open only to prove the server answers. It is
                     ' closed here because later steps reopen it with a different catalog.
                     SqlConnection1.Close()
-                    X.InitialCatalog = ComboBox1.Text
-                    Form1.SqlConnectionString = X.ConnectionString
+                    ConnectionBuilder.InitialCatalog = ComboBox1.Text
+                    Form1.SqlConnectionString = ConnectionBuilder.ConnectionString
                     Dim T As New Form7
                     T.Show()
                 Else
@@ -64,8 +64,8 @@ Public Class Form6
                         MsgBox("Необходимая для работы структура SQL-данных успешно создана.", MsgBoxStyle.Information + MsgBoxStyle.OkOnly, "Мастер настройки ProjectExplorer")
                     End If
 
-                    X.InitialCatalog = ComboBox1.Text
-                    Form1.SqlConnectionString = X.ConnectionString
+                    ConnectionBuilder.InitialCatalog = ComboBox1.Text
+                    Form1.SqlConnectionString = ConnectionBuilder.ConnectionString
                     Dim T As New Form7
                     T.Show()
                 Else
@@ -107,20 +107,20 @@ Public Class Form6
     ''' Opens and closes the connection for each block, so every block runs in its own session.
     ''' </summary>
     Private Sub ExecOneSQL(ByVal OneCommand As String)
-        X.InitialCatalog = ComboBox1.Text
+        ConnectionBuilder.InitialCatalog = ComboBox1.Text
         ' The cursor is restored in Finally on both success and failure.
         Dim SavePointer = Cursor
         Cursor = System.Windows.Forms.Cursors.WaitCursor
         Application.DoEvents()
         SqlCommand1.CommandText = OneCommand
-        SqlConnection1.ConnectionString = X.ConnectionString
+        SqlConnection1.ConnectionString = ConnectionBuilder.ConnectionString
         Try
             SqlConnection1.Open()
             SqlCommand1.ExecuteNonQuery()
             SqlConnection1.Close()
         Catch Ex As Data.SqlClient.SqlException
             MsgBox("Не удалось создать структуру данных, необходимую для работы программы." & vbCrLf & _
-                   "(" & X.ConnectionString & ")" & vbCrLf & _
+                   "(" & ConnectionBuilder.ConnectionString & ")" & vbCrLf & _
                    Ex.Procedure & ":" & CStr(Ex.Number) & vbCrLf & Ex.Message & vbCrLf & _
                    "SQL-cтруктуру легко создать и вручную, выполнив соответствующий скрипт из ресуров этой сборки." & vbCrLf & vbCrLf & _
                    "(*)Примечание. Выделение ресурсов из сборки можно сделать например инструментом <Reflector for .NET>," & vbCrLf & _
@@ -140,7 +140,7 @@ Public Class Form6
     ''' </summary>
     Private Sub CreateBase()
         ' CREATE DATABASE тоже SQL-команда, знач его можно выполнять и обычными SQL-командами
-        X.InitialCatalog = "master"            ' Коннектимся к master-базе - все базы найдутся
+        ConnectionBuilder.InitialCatalog = "master"            ' Коннектимся к master-базе - все базы найдутся
 
         Dim SQLCommand As String
         ' The 2005 and 2000 templates use different placeholders, so each branch replaces its own.
@@ -164,14 +164,14 @@ Public Class Form6
         Cursor = System.Windows.Forms.Cursors.WaitCursor
         Application.DoEvents()
         SqlCommand1.CommandText = SQLCommand
-        SqlConnection1.ConnectionString = X.ConnectionString
+        SqlConnection1.ConnectionString = ConnectionBuilder.ConnectionString
         Try
             SqlConnection1.Open()
             SqlCommand1.ExecuteNonQuery()
             SqlConnection1.Close()
             MsgBox("Новая база успешно создана.", MsgBoxStyle.Information + MsgBoxStyle.OkOnly, "Мастер настройки ProjectExplorer")
         Catch Ex As Data.SqlClient.SqlException
-            MsgBox("Не удалось создать новую базу." & vbCrLf & "(" & X.ConnectionString & ")" & vbCrLf & _
+            MsgBox("Не удалось создать новую базу." & vbCrLf & "(" & ConnectionBuilder.ConnectionString & ")" & vbCrLf & _
                    Ex.Procedure & ":" & CStr(Ex.Number) & vbCrLf & Ex.Message & vbCrLf & _
                    "SQL-cтруктуру, необходимую для работы программы можно создать и в существующей базе.", _
                    MsgBoxStyle.OkOnly + MsgBoxStyle.Exclamation, "SQL Connection")
@@ -206,11 +206,11 @@ Public Class Form6
     End Sub
 
     ''' <summary>
-    ''' X.Clear drops any earlier catalog, so Connect rebuilds the builder without one before the
-    ''' server's databases are listed.
+    ''' ConnectionBuilder.Clear drops any earlier catalog, so Connect rebuilds the builder without
+    ''' one before the server's databases are listed.
     ''' </summary>
     Private Sub RadioButton1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles RadioButton1.Click
-        X.Clear()
+        ConnectionBuilder.Clear()
         TextBox1.Enabled = False
         Button2.Enabled = False
         ComboBox1.Enabled = True
@@ -238,17 +238,17 @@ Public Class Form6
     ''' opened.
     ''' </summary>
     Private Function Connect() As Boolean
-        X.DataSource = Form1.SqlServerName
+        ConnectionBuilder.DataSource = Form1.SqlServerName
         ' Windows authentication ignores the login and password; SQL authentication copies them
         ' from Form1.
         If Form1.SqlAutentification Then
-            X.IntegratedSecurity = True
+            ConnectionBuilder.IntegratedSecurity = True
         Else
-            X.IntegratedSecurity = False
-            X.UserID = Form1.SqlLogin
-            X.Password = Form1.SqlPass
+            ConnectionBuilder.IntegratedSecurity = False
+            ConnectionBuilder.UserID = Form1.SqlLogin
+            ConnectionBuilder.Password = Form1.SqlPass
         End If
-        SqlConnection1.ConnectionString = X.ConnectionString
+        SqlConnection1.ConnectionString = ConnectionBuilder.ConnectionString
 
         Dim SavePointer = Cursor
         Cursor = System.Windows.Forms.Cursors.WaitCursor
@@ -257,7 +257,7 @@ Public Class Form6
             SqlConnection1.Open()
         Catch Ex As Data.SqlClient.SqlException
             MsgBox("Не удалось установить коннект с SQL-сервером. " & vbCrLf & _
-                   "(" & X.ConnectionString & ")" & vbCrLf & _
+                   "(" & ConnectionBuilder.ConnectionString & ")" & vbCrLf & _
                    "Попробуйте сначала.", MsgBoxStyle.OkOnly + MsgBoxStyle.Critical, "Мастер настройки ProjectExplorer")
             ' Finally still restores the cursor before this return takes effect.
             Return False
@@ -265,7 +265,7 @@ Public Class Form6
             Cursor = SavePointer
         End Try
         MsgBox("Есть коннект с SQL-сервером." & vbCrLf & _
-               "(" & X.ConnectionString & ")", MsgBoxStyle.OkOnly + MsgBoxStyle.Information, "Мастер настройки ProjectExplorer")
+               "(" & ConnectionBuilder.ConnectionString & ")", MsgBoxStyle.OkOnly + MsgBoxStyle.Information, "Мастер настройки ProjectExplorer")
         Return True
     End Function
 

@@ -85,8 +85,8 @@ Module WriteToSQL
   ''' journal row, deletes from the database, then removes the row from the dataset.
   ''' </summary>
   Public Sub SQL_DeleteCurrent()
-    Dim H_V As DataRowView = frMain.BS1.Current
-    Dim I As Integer = H_V("I")
+    Dim CurrentView As DataRowView = frMain.BS1.Current
+    Dim I As Integer = CurrentView("I")
     If frMain.DebugTraceMode Then frMain.DebugTrace.Add("SQL_DeleteCurrent. DbKey=" & I)
     For i2 As Integer = 0 To frMain.PJ_DS1.PJ_Error.Rows.Count - 1
       ' Rows already marked Deleted are skipped first because reading a field of a deleted row
@@ -193,7 +193,7 @@ Module WriteToSQL
           frMain.PJ_ErrorTA1.UpdateErrRecord(PD.PJ_Error(i).TesterDirectComment, PD.PJ_Error(i).ToErrorType, PD.PJ_Error(i).ToProject, PD.PJ_Error(i).ToProgrammer, _
                                              PD.PJ_Error(i).CreateSignature, PD.PJ_Error(i).CreateDate, ErrKey)
         Catch ex As Exception
-          Dim FDSC As FrDebugSaveChanges = New frDebugSaveChanges
+          Dim FDSC As frDebugSaveChanges = New frDebugSaveChanges
           FDSC.Show()
           If frMain.DebugTraceMode Then
             Dim FDST As New frDebugStackTrace

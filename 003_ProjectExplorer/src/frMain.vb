@@ -640,8 +640,8 @@ Public Class frMain
         ' Rows per page are the margin height divided by the font height, rounded to an integer. A
         ' 900-unit margin with an 18-unit font gives 50. The loop then draws indexes 0 to 50 and
         ' advances the cursor by 51.
-        Dim MaxRow As Single = MyPrintFnt.GetHeight(e.Graphics)
-        Dim PrintAbleLinesCount As Integer = e.MarginBounds.Height / MaxRow
+        Dim LineHeight As Single = MyPrintFnt.GetHeight(e.Graphics)
+        Dim PrintAbleLinesCount As Integer = e.MarginBounds.Height / LineHeight
 
         For c As Integer = 0 To PrintAbleLinesCount
             ' The three icons are drawn 25 units apart, followed by the text "key.comment" at 75.

@@ -23,9 +23,9 @@ Public Class frReconnect
         ' show no text: the rows are sized once here.
         G1.AutoResizeRows()
      
-        For iu As Integer = 0 To G1.Rows.Count - 1
-            If G1.Rows(iu).Cells(0).Value = frMain.CurrentConnectionString Then
-                G1.Rows(iu).Cells(0).Style.BackColor = Color.Aqua
+        For i As Integer = 0 To G1.Rows.Count - 1
+            If G1.Rows(i).Cells(0).Value = frMain.CurrentConnectionString Then
+                G1.Rows(i).Cells(0).Style.BackColor = Color.Aqua
             End If
         Next
         NewConnect()
